@@ -1,0 +1,422 @@
+Option Explicit On
+
+Imports System.Xml
+Imports TSSFL.UIControl
+Imports TSSFL.Utility
+
+Partial Public Class Main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ts As ToolStrip
+    Friend WithEvents tt As ToolTip
+
+#Region " Variables "
+
+#End Region
+
+#Region " Page Templates "
+
+#Region " Methods "
+
+    ''' <summary>
+    ''' Texts come from translation keys held in each control's AccessibleDescription, and for
+    ''' toolbar buttons the tooltip comes from AccessibleName. A missing or empty key leaves the
+    ''' designer text. Outside a start path ending in "Debug", every error is skipped and the next
+    ''' statement runs.
+    ''' </summary>
+    Public Sub LoadLangText()
+        '// Translate all menu items
+        If Not Declarer.startPath Like "*Debug" Then On Error Resume Next
+        tsmiAbout.Text = SelfService.Nosa("about") & "Easy Work Time Calculator"
+        For Each tsi As Object In ts.Items
+            If TypeOf tsi Is ToolStripButton Then
+                Dim tsb As ToolStripButton = tsi
+                If tsb.AccessibleDescription IsNot Nothing Then
+                    If tsb.AccessibleDescription.Length > 0 Then tsb.Text = SelfService.Nosa(tsb.AccessibleDescription)
+                End If
+                If tsb.AccessibleName IsNot Nothing Then
+                    If tsb.AccessibleName.Length > 0 Then tsb.ToolTipText = SelfService.Nosa(tsb.AccessibleName)
+                End If
+            End If
+            If TypeOf tsi Is ToolStripDropDownButton Then
+                Dim tsddb As ToolStripDropDownButton = tsi
+                If tsddb.AccessibleDescription IsNot Nothing Then
+                    If tsddb.AccessibleDescription.Length > 0 Then tsddb.Text = SelfService.Nosa(tsddb.AccessibleDescription)
+                End If
+                If tsddb.AccessibleName IsNot Nothing Then
+                    If tsddb.AccessibleName.Length > 0 Then tsddb.ToolTipText = SelfService.Nosa(tsddb.AccessibleName)
+                End If
+                For Each tsmi As Object In tsddb.DropDownItems
+                    If TypeOf tsmi Is ToolStripMenuItem Then
+                        Dim _tsmi As ToolStripMenuItem = tsmi
+                        If _tsmi.AccessibleDescription IsNot Nothing Then
+                            If _tsmi.AccessibleDescription.Length > 0 Then _tsmi.Text = SelfService.Nosa(_tsmi.AccessibleDescription)
+                        End If
+                        If _tsmi.AccessibleName IsNot Nothing Then
+                            ' On drop-down items, AccessibleName is the key for the shortcut text
+                            ' shown beside the item, not for a tooltip.
+                            If _tsmi.AccessibleName.Length > 0 Then _tsmi.ShortcutKeyDisplayString = SelfService.Nosa(_tsmi.AccessibleName)
+                        End If
+                    End If
+                Next
+            End If
+        Next
+        ' cmsS is not walked by the loops, so its copy item is set here on its own.
+        tsmiSCopy2.Text = SelfService.Nosa(tsmiSCopy2.AccessibleDescription)
+
+        For Each tsi As Object In cmsTV.Items
+            If TypeOf tsi Is ToolStripMenuItem Then
+                Dim tsmi As ToolStripMenuItem = tsi
+                If tsmi.AccessibleDescription IsNot Nothing Then
+                    If tsmi.AccessibleDescription.Length > 0 Then tsmi.Text = SelfService.Nosa(tsmi.AccessibleDescription)
+                End If
+            End If
+        Next
+
+        For Each tsi As Object In cmsTLV.Items
+            If TypeOf tsi Is ToolStripMenuItem Then
+                Dim tsmi As ToolStripMenuItem = tsi
+                If tsmi.AccessibleDescription IsNot Nothing Then
+                    If tsmi.AccessibleDescription.Length > 0 Then tsmi.Text = SelfService.Nosa(tsmi.AccessibleDescription)
+                End If
+                If tsmi.AccessibleName IsNot Nothing Then
+                    If tsmi.AccessibleName.Length > 0 Then tsmi.ShortcutKeyDisplayString = SelfService.Nosa(tsmi.AccessibleName)
+                End If
+            End If
+        Next
+        For Each tsi As Object In tsmiTCopy2.DropDownItems
+            If TypeOf tsi Is ToolStripMenuItem Then
+                Dim tsmi As ToolStripMenuItem = tsi
+                If tsmi.AccessibleDescription IsNot Nothing Then
+                    If tsmi.AccessibleDescription.Length > 0 Then tsmi.Text = SelfService.Nosa(tsmi.AccessibleDescription)
+                End If
+            End If
+        Next
+
+        '// Translate all controls in filter panel
+        For Each c As Control In pFilter.Controls
+            ' Only direct children of the filter panel are translated.
+            If c.AccessibleDescription IsNot Nothing Then
+                If c.AccessibleDescription.Length > 0 Then c.Text = SelfService.Nosa(c.AccessibleDescription)
+            End If
+        Next
+
+        '// Translate all column headers in the TListView
+        With tlv.Columns
+            ' Columns are found by their Name, so the header names must stay as listed here.
+            .Item("chWork").Text = SelfService.Nosa("task")
+            .Item("chCate").Text = SelfService.Nosa("categ")
+            .Item("chStatus").Text = SelfService.Nosa("status")
+            .Item("chBegan").Text = SelfService.Nosa("start_time")
+            .Item("chFinished").Text = SelfService.Nosa("end_time")
+            .Item("chYears").Text = SelfService.Nosa("years1")
+            .Item("chMonths").Text = SelfService.Nosa("month1")
+            .Item("chWeeks").Text = SelfService.Nosa("weeks2")
+            .Item("chDays").Text = SelfService.Nosa("days2")
+            .Item("chHours").Text = SelfService.Nosa("hours2")
+            .Item("chMinutes").Text = SelfService.Nosa("mins3")
+            .Item("chSeconds").Text = SelfService.Nosa("secs1")
+        End With
+        '// Translate all column headers in the TListView with summing
+        With tlvS.Columns
+            .Item("chSYears").Text = SelfService.Nosa("years1")
+            .Item("chSMonths").Text = SelfService.Nosa("month1")
+            .Item("chSWeeks").Text = SelfService.Nosa("weeks2")
+            .Item("chSDays").Text = SelfService.Nosa("days2")
+            .Item("chSHours").Text = SelfService.Nosa("hours2")
+            .Item("chSMinutes").Text = SelfService.Nosa("mins3")
+            .Item("chSSeconds").Text = SelfService.Nosa("secs1")
+        End With
+        ' The summary list must already hold two rows: the sum at 0 and the average at 1.
+        tlvS.Items.Item(0).Text = SelfService.Nosa("sum1")
+        tlvS.Items.Item(1).Text = SelfService.Nosa("average1")
+
+        '// Set manually the location of the filter components, versus clearer code
+        lStatus.Left = lFilter.Left + lFilter.Width + 9
+        ' Each filter control is placed 9 pixels after its left neighbour, so this must run after
+        ' the text changes above and keep this order.
+        cbWait.Left = lStatus.Left + lStatus.Width + 9
+        cbStarted.Left = cbWait.Left + cbWait.Width + 9
+        cbPaused.Left = cbStarted.Left + cbStarted.Width + 9
+        cbFinished.Left = cbPaused.Left + cbPaused.Width + 9
+        lStart.Left = cbFinished.Left + cbFinished.Width + 9
+        rbYesAndToday.Left = lStart.Left + lStart.Width + 9
+        rbWeek.Left = rbYesAndToday.Left + rbYesAndToday.Width + 9
+        bMore.Left = rbWeek.Left + rbWeek.Width + 9
+        ' The second row of filters starts again from lTask.
+        tbName.Left = lTask.Left + lTask.Width + 9
+        rbCustom.Left = tbName.Left + tbName.Width + 9
+        dtpFrom.Left = rbCustom.Left + rbCustom.Width + 9
+        lSub.Left = dtpFrom.Left + dtpFrom.Width + 9
+        dtpTo.Left = lSub.Left + lSub.Width + 9
+        bGo.Left = dtpTo.Left + dtpTo.Width + 9
+
+        With tsddbLang
+            ' Cleared first, so calling this again after a language change does not add the list
+            ' twice. Language names are shown in their own language; only the last entry is
+            ' translated.
+            .DropDownItems.Clear()
+            .DropDownItems.Add("Deutsch")
+            .DropDownItems.Add("English")
+            .DropDownItems.Add("Español")
+            .DropDownItems.Add("Italiano")
+            .DropDownItems.Add("Nederlands")
+            .DropDownItems.Add("Polski")
+            .DropDownItems.Add("Português (Brasil)")
+            .DropDownItems.Add("Slovenščina")
+            .DropDownItems.Add("Türkçe")
+            .DropDownItems.Add("Русский")
+            .DropDownItems.Add("简体中文")
+            .DropDownItems.Add("繁體中文")
+            ' "-" becomes a separator, which the checking loops below skip because it is not a
+            ' ToolStripMenuItem.
+            .DropDownItems.Add("-")
+            .DropDownItems.Add(SelfService.Nosa("translate"))
+        End With
+
+        '// Set check for the selected translation language
+        Dim known As Boolean
+        For Each tsmi As Object In tsddbLang.DropDownItems
+            If TypeOf tsmi Is ToolStripMenuItem Then
+                Dim _tsmi As ToolStripMenuItem = tsmi
+                ' Matches the saved code to the displayed name, so a new language needs an entry
+                ' both in the list above and here.
+                If (My.Settings.lang = "en" AndAlso _tsmi.Text = "English") OrElse
+                    (My.Settings.lang = "nl" AndAlso _tsmi.Text = "Nederlands") OrElse
+                    (My.Settings.lang = "it" AndAlso _tsmi.Text = "Italiano") OrElse
+                    (My.Settings.lang = "es" AndAlso _tsmi.Text = "Español") OrElse
+                    (My.Settings.lang = "de" AndAlso _tsmi.Text = "Deutsch") OrElse
+                    (My.Settings.lang = "tr" AndAlso _tsmi.Text = "Türkçe") OrElse
+                    (My.Settings.lang = "ru" AndAlso _tsmi.Text = "Русский") OrElse
+                    (My.Settings.lang = "pl" AndAlso _tsmi.Text = "Polski") OrElse
+                    (My.Settings.lang = "sl" AndAlso _tsmi.Text = "Slovenščina") OrElse
+                    (My.Settings.lang = "sc" AndAlso _tsmi.Text = "简体中文") OrElse
+                    (My.Settings.lang = "pt_br" AndAlso _tsmi.Text = "Português (Brasil)") OrElse
+                    (My.Settings.lang = "tc" AndAlso _tsmi.Text = "繁體中文") Then
+                    _tsmi.Checked = True
+                    known = True
+                    Exit For
+                End If
+            End If
+        Next
+        ' An unset or unknown code checks English.
+        If Not known Then
+            For Each tsmi As Object In tsddbLang.DropDownItems
+                If TypeOf tsmi Is ToolStripMenuItem Then
+                    Dim _tsmi As ToolStripMenuItem = tsmi
+                    If _tsmi.Text = "English" Then
+                        _tsmi.Checked = True
+                        Exit For
+                    End If
+                End If
+            Next
+        End If
+    End Sub
+
+#End Region
+
+#End Region
+
+#Region " Custom events "
+
+    '// Treeview MouseClick event
+    Private Sub tv_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles tv.MouseClick
+        If Not Declarer.startPath Like "*Debug" Then On Error Resume Next
+        If e.Button = Windows.Forms.MouseButtons.Right Then
+            ' A right click selects the node under the pointer so the context menu acts on it.
+            ' Clicking empty space keeps the current selection.
+            Dim tn As TreeNode = tv.GetNodeAt(e.X, e.Y)
+            If tn IsNot Nothing Then tv.SelectedNode = tn
+        End If
+    End Sub
+
+    '// Context menu ItemClicked event
+    Private Sub cmsTV_ItemClicked(sender As Object, e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles cmsTV.ItemClicked, cmsTLV.ItemClicked, cmsS.ItemClicked
+        If Not Declarer.startPath Like "*Debug" Then On Error Resume Next
+        ' One handler serves all three context menus, so all of them are closed before the chosen
+        ' item is dispatched.
+        cmsTV.Visible = False
+        cmsTLV.Visible = False
+        cmsS.Visible = False
+        TSDDB_DropDownItemClicked(sender, e)
+    End Sub
+
+    Private Sub LoadTasks(cate As String)
+        '/// Loads all tasks from the selected category
+        Dim doc As New XmlDocument()
+        Dim cate1, status1, date1 As String, date2 As Date, xml2 As XmlNodeList, tlvi As ListViewItem
+        Try
+            tlv.Items.Clear()
+            doc.Load(Declarer.tasksFile)
+            ' Categories are stored in the cate attribute wrapped in slashes, so matching "/name/"
+            ' keeps one category from matching another whose name merely contains it.
+            xml2 = doc("EWTC_TASKS").SelectNodes("*[contains(@cate, '/" & cate & "/')]")
+            For Each xml1 As XmlNode In xml2
+                status1 = xml1.Attributes.Item("status").Value
+                date1 = xml1.Attributes.Item("began").Value
+                If Not date1 = "-" Then
+                    ' Dates are read by position: a four-digit year at 0, then two-digit month,
+                    ' day, hour, minute and second at 5, 8, 11, 14 and 17, with one separator
+                    ' between each. A "-" means the time is not set.
+                    date2 = New Date(date1.Substring(0, 4), date1.Substring(5, 2), date1.Substring(8, 2),
+                                                                date1.Substring(11, 2), date1.Substring(14, 2), date1.Substring(17, 2))
+                End If
+                '// Set work from waiting to started
+                If status1 = "W" AndAlso Not date1 = "-" AndAlso DateTime.Compare(date2, Now) <= 0 Then
+                    DirectCast(xml1, XmlElement).SetAttribute("status", "S")
+                    status1 = "S"
+                    doc.Save(Declarer.tasksFile)
+                End If
+
+                '// Process status
+                status1 = IIf(status1 = "S", SelfService.Nosa("started2"), IIf(status1 = "F", SelfService.Nosa("finished2"), IIf(status1 = "W", SelfService.Nosa("wait"), SelfService.Nosa("paused")))).ToString
+                '// Insert new listview item
+                tlvi = tlv.Items.Add(xml1.Attributes.Item("name").Value)
+                ' The XML element name becomes the item name. The timer uses it to find the same
+                ' element again, so element names must be unique under EWTC_TASKS.
+                tlvi.Name = xml1.Name
+                tlvi.ToolTipText = xml1.Attributes.Item("tooltip").Value
+                '// Add item subitems
+                cate1 = xml1.Attributes.Item("cate").Value
+                ' Drops the wrapping slashes, turning "/work/" into "work". That is the key used
+                ' to find the tree node and the value kept in the category tag.
+                cate1 = cate1.Substring(1, cate1.Length - 2)
+                ' If no tree node has this key, indexing the empty result throws. The Catch
+                ' reports it, and the remaining tasks are not listed.
+                tlvi.SubItems.Add(tv.Nodes.Find(cate1, True)(0).Text)
+                ' Sub-item tags keep the raw values behind the formatted text: the category key,
+                ' the last-paused value, and the began and ended strings ("-" when unset).
+                tlvi.SubItems(1).Tag = cate1
+                tlvi.SubItems.Add(status1)
+                tlvi.SubItems(2).Tag = xml1.Attributes.Item("last-paused").Value
+                If Not date1 = "-" Then
+                    tlvi.SubItems.Add(Format(date2, "d") & " " & Format(date2, "HH:mm:ss (ddd)"))
+                Else : tlvi.SubItems.Add(xml1.Attributes.Item("began").Value)
+                End If
+                tlvi.SubItems(3).Tag = xml1.Attributes.Item("began").Value
+                date1 = xml1.Attributes.Item("ended").Value
+                If Not date1 = "-" Then
+                    date2 = New Date(date1.Substring(0, 4), date1.Substring(5, 2), date1.Substring(8, 2),
+                                     date1.Substring(11, 2), date1.Substring(14, 2), date1.Substring(17, 2))
+                    tlvi.SubItems.Add(Format(date2, "d") & " " & Format(date2, "HH:mm:ss (ddd)"))
+                Else : tlvi.SubItems.Add(xml1.Attributes.Item("ended").Value)
+                End If
+                tlvi.SubItems(4).Tag = xml1.Attributes.Item("ended").Value
+                tlvi.Tag = xml1.Attributes.Item("paused").Value
+                '// Add sum columns, but with empty text
+                tlvi.SubItems.Add("")
+                tlvi.SubItems.Add("")
+                tlvi.SubItems.Add("")
+                tlvi.SubItems.Add("")
+                tlvi.SubItems.Add("")
+                tlvi.SubItems.Add("")
+                tlvi.SubItems.Add("")
+                '// Set the counters of paused and finished tasks
+                If General.InStrings(tlvi.SubItems(2).Text, {SelfService.Nosa("paused"), SelfService.Nosa("finished2")}) Then SelfService.SetCounter(tlvi)
+
+                If tlvi.SubItems(2).Text = SelfService.Nosa("paused") Then
+                    tlvi.ForeColor = Color.FromArgb(My.Settings.paused)
+                ElseIf tlvi.SubItems(2).Text = SelfService.Nosa("finished2") Then
+                    tlvi.ForeColor = Color.FromArgb(My.Settings.finished)
+                ElseIf tlvi.SubItems(2).Text = SelfService.Nosa("wait") Then
+                    tlvi.ForeColor = Color.FromArgb(My.Settings.wait)
+                Else : tlvi.ForeColor = Color.FromArgb(My.Settings.started)
+                End If
+
+            Next
+        Catch ex As Exception : MsgBox(SelfService.Nosa("inter_err") & ex.Message & ControlChars.NewLine & SelfService.Nosa("check_data") & Declarer.tasksFile, MsgBoxStyle.Exclamation)
+        End Try
+    End Sub
+
+#End Region
+
+#Region " Timer events "
+
+    '// Started tasks
+    Private Sub t_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles t.Tick
+        If Not Declarer.startPath Like "*Debug" Then On Error Resume Next
+        '// Cycle all works and convert started/waiting task
+        Dim status As String, xmlDate3 As Date
+        ' Conversion runs before the counter check below, so a task that becomes started on this
+        ' tick is counted on the same tick.
+        For Each tlvi As ListViewItem In tlv.Items
+            If tlvi.SubItems(2).Text = SelfService.Nosa("wait") Then
+                status = tlvi.SubItems(3).Tag.ToString
+                If Not status = "-" Then
+                    xmlDate3 = New Date(status.Substring(0, 4), status.Substring(5, 2), status.Substring(8, 2),
+                                                                status.Substring(11, 2), status.Substring(14, 2), status.Substring(17, 2))
+                    If DateTime.Compare(xmlDate3, Now) <= 0 Then
+                        Dim doc As New XmlDocument
+                        doc.Load(Declarer.tasksFile)
+                        ' The element is looked up by the item name, which LoadTasks set from the
+                        ' XML element name.
+                        DirectCast(doc("EWTC_TASKS")(tlvi.Name), XmlElement).SetAttribute("status", "S")
+                        tlvi.SubItems(2).Text = SelfService.Nosa("started2")
+                        doc.Save(Declarer.tasksFile)
+                    End If
+                End If
+            End If
+            If tlvi.SubItems(2).Text = SelfService.Nosa("started2") Then SelfService.SetCounter(tlvi)
+        Next
+        ' Statistics are refreshed only after every counter in the list has been updated.
+        SelfService.UpdateStatistics()
+    End Sub
+#End Region
+
+#Region " TListView column click event, for sorting "
+
+    Private Sub tlv_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles tlv.ColumnClick
+        If Not Declarer.startPath Like "*Debug" Then On Error Resume Next
+        '// Sort all columnheaders
+        For Each clh As ColumnHeader In tlv.Columns
+            ' Remove any arrow first, so only the clicked header carries one.
+            clh.Text = clh.Text.Replace(" ▼", "").Replace(" ▲", "")
+        Next
+        ' The direction is one flag for the whole list, not one per column. Clicking a different
+        ' column reverses the current order instead of starting ascending.
+        If tlv.Sorting = Windows.Forms.SortOrder.Ascending Then
+            tlv.Sorting = Windows.Forms.SortOrder.Descending
+            tlv.Columns.Item(e.Column).Text &= " ▼"
+        Else
+            tlv.Sorting = Windows.Forms.SortOrder.Ascending
+            tlv.Columns.Item(e.Column).Text &= " ▲"
+        End If
+
+        '// Sort column based on the listview sorting
+        tlv.ListViewItemSorter = New ListViewItemComparer(e.Column, tlv.Sorting)
+    End Sub
+
+#End Region
+
+#Region " More info about a work in the TListView without opening the task window "
+
+    Private Sub tlv_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles tlv.MouseMove
+        If Not Declarer.startPath Like "*Debug" Then On Error Resume Next
+        Dim info As ListViewHitTestInfo = tlv.HitTest(e.X, e.Y)
+        ' Only reacts when the pointer has really moved. MouseMove can fire again at the same
+        ' spot, which would otherwise show the tooltip over and over.
+        If Not _lastPos = e.Location Then
+            If Not info.Item Is Nothing AndAlso Not info.SubItem Is Nothing Then
+                tt.ToolTipTitle = info.Item.Text
+                ' The tooltip sits 3 pixels right of and below the pointer and stays for 6000 ms.
+                tt.Show(info.Item.ToolTipText, info.Item.ListView, e.X + 3, e.Y + 3, 6000)
+            Else
+                tt.SetToolTip(tlv, String.Empty)
+            End If
+        End If
+        _lastPos = e.Location
+    End Sub
+
+#End Region
+
+#Region " Open an existing task if ps DoubleClick "
+
+    Private Sub tlv_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tlv.DoubleClick
+        If Not Declarer.startPath Like "*Debug" Then On Error Resume Next
+        '// Add a task, or edit the selected one
+        If tlv.SelectedItems.Count < 1 Then TSDDB_DropDownItemClicked(tlv, New ToolStripItemClickedEventArgs(tsmiAddTask)) Else TSDDB_DropDownItemClicked(tlv, New ToolStripItemClickedEventArgs(tsmiEditTask))
+    End Sub
+
+#End Region
+
+End Class
