@@ -252,8 +252,8 @@ Partial Public Class Main
             ' keeps one category from matching another whose name merely contains it.
             xml2 = doc("EWTC_TASKS").SelectNodes("*[contains(@cate, '/" & cate & "/')]")
             For Each xml1 As XmlNode In xml2
-                status1 = xml1.Attributes.Item("status").Value
-                date1 = xml1.Attributes.Item("began").Value
+                status1 = xml1.Attributes("status").Value
+                date1 = xml1.Attributes("began").Value
                 If Not date1 = "-" Then
                     ' Dates are read by position: a four-digit year at 0, then two-digit month,
                     ' day, hour, minute and second at 5, 8, 11, 14 and 17, with one separator
@@ -271,13 +271,13 @@ Partial Public Class Main
                 '// Process status
                 status1 = IIf(status1 = "S", SelfService.Nosa("started2"), IIf(status1 = "F", SelfService.Nosa("finished2"), IIf(status1 = "W", SelfService.Nosa("wait"), SelfService.Nosa("paused")))).ToString
                 '// Insert new listview item
-                tlvi = tlv.Items.Add(xml1.Attributes.Item("name").Value)
+                tlvi = tlv.Items.Add(xml1.Attributes("name").Value)
                 ' The XML element name becomes the item name. The timer uses it to find the same
                 ' element again, so element names must be unique under EWTC_TASKS.
                 tlvi.Name = xml1.Name
-                tlvi.ToolTipText = xml1.Attributes.Item("tooltip").Value
+                tlvi.ToolTipText = xml1.Attributes("tooltip").Value
                 '// Add item subitems
-                cate1 = xml1.Attributes.Item("cate").Value
+                cate1 = xml1.Attributes("cate").Value
                 ' Drops the wrapping slashes, turning "/work/" into "work". That is the key used
                 ' to find the tree node and the value kept in the category tag.
                 cate1 = cate1.Substring(1, cate1.Length - 2)
@@ -288,21 +288,21 @@ Partial Public Class Main
                 ' the last-paused value, and the began and ended strings ("-" when unset).
                 tlvi.SubItems(1).Tag = cate1
                 tlvi.SubItems.Add(status1)
-                tlvi.SubItems(2).Tag = xml1.Attributes.Item("last-paused").Value
+                tlvi.SubItems(2).Tag = xml1.Attributes("last-paused").Value
                 If Not date1 = "-" Then
                     tlvi.SubItems.Add(Format(date2, "d") & " " & Format(date2, "HH:mm:ss (ddd)"))
-                Else : tlvi.SubItems.Add(xml1.Attributes.Item("began").Value)
+                Else : tlvi.SubItems.Add(xml1.Attributes("began").Value)
                 End If
-                tlvi.SubItems(3).Tag = xml1.Attributes.Item("began").Value
-                date1 = xml1.Attributes.Item("ended").Value
+                tlvi.SubItems(3).Tag = xml1.Attributes("began").Value
+                date1 = xml1.Attributes("ended").Value
                 If Not date1 = "-" Then
                     date2 = New Date(date1.Substring(0, 4), date1.Substring(5, 2), date1.Substring(8, 2),
                                      date1.Substring(11, 2), date1.Substring(14, 2), date1.Substring(17, 2))
                     tlvi.SubItems.Add(Format(date2, "d") & " " & Format(date2, "HH:mm:ss (ddd)"))
-                Else : tlvi.SubItems.Add(xml1.Attributes.Item("ended").Value)
+                Else : tlvi.SubItems.Add(xml1.Attributes("ended").Value)
                 End If
-                tlvi.SubItems(4).Tag = xml1.Attributes.Item("ended").Value
-                tlvi.Tag = xml1.Attributes.Item("paused").Value
+                tlvi.SubItems(4).Tag = xml1.Attributes("ended").Value
+                tlvi.Tag = xml1.Attributes("paused").Value
                 '// Add sum columns, but with empty text
                 tlvi.SubItems.Add("")
                 tlvi.SubItems.Add("")

@@ -268,6 +268,7 @@ Partial Public Class Main
     End Sub
 
     Private _lastPos As Point = New Point(-1, -1)
+    Private _loading As Boolean
 
 #End Region
 

@@ -97,6 +97,7 @@ Partial Public Class Main
     Friend WithEvents ToolStripSeparator6 As ToolStripSeparator
     Friend WithEvents tsmiHTrans As ToolStripMenuItem
     Friend WithEvents ToolStripSeparator9 As ToolStripSeparator
+    Friend WithEvents tsc As ToolStripContainer
 #End Region
 #End Region
 #End Region
