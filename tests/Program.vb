@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Reflection
 
 ''' <summary>
 ''' Points the data folder and user.config at a temp folder before anything reads them.
@@ -15,9 +16,73 @@ Public Class TempUserFolders
 
     <OneTimeTearDown>
     Public Sub RemoveTemp()
+        Program.CloseMain()
         If Directory.Exists(Root) Then Directory.Delete(Root, True)
     End Sub
 End Class
+
+''' <summary>
+''' Starts the program the way Run does, and answers the message boxes it shows.
+''' </summary>
+Public Module Program
+
+    ''' <summary>Raises Startup, then shows the main window.</summary>
+    Public Function Start() As Main
+        My.Application.StartAsProgram()
+        My.Forms.Main.Show()
+        Return My.Forms.Main
+    End Function
+
+    ''' <summary>A first start: no data folder, settings at their defaults, the version text "9.0".</summary>
+    Public Function StartFresh() As Main
+        CloseMain()
+        Dim config As String = Path.Combine(TempUserFolders.Root, "config")
+        If Directory.Exists(config) Then Directory.Delete(config, True)
+        My.Settings.Reset()
+        My.Settings.u_ver = TempFile("ver.txt", "9.0")
+        Return Start()
+    End Function
+
+    Public Sub CloseMain()
+        If Application.OpenForms.OfType(Of Main).Any() Then My.Forms.Main.Close()
+    End Sub
+
+    ''' <summary>Writes a file in the temp folder and returns its file:// address.</summary>
+    Public Function TempFile(name As String, text As String) As String
+        Directory.CreateDirectory(TempUserFolders.Root)
+        Dim file As String = Path.Combine(TempUserFolders.Root, name)
+        IO.File.WriteAllText(file, text)
+        Return New Uri(file).AbsoluteUri
+    End Function
+
+    ''' <summary>
+    ''' Runs act and answers each message box it opens with the next answer (OK when none is left);
+    ''' returns the texts the boxes showed.
+    ''' </summary>
+    Public Function Answering(act As Action, ParamArray answers() As DialogResult) As List(Of String)
+        Dim shown As New List(Of String)
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick,
+            Sub()
+                Dim box As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible)
+                If box Is Nothing Then Return
+                shown.Add(CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box)))
+                box.DialogResult = If(shown.Count <= answers.Length, answers(shown.Count - 1), DialogResult.OK)
+            End Sub
+        timer.Start()
+        Try
+            act()
+        Finally
+            timer.Dispose()
+        End Try
+        Return shown
+    End Function
+
+    ''' <summary>Clicks the drop-down item with this text or name, as a user does.</summary>
+    Public Sub Click(button As ToolStripDropDownItem, item As String)
+        button.DropDownItems.Cast(Of ToolStripItem).First(Function(i) i.Text = item OrElse i.Name = item).PerformClick()
+    End Sub
+End Module
 
 Namespace My
     Partial Friend Class MyApplication
