@@ -380,6 +380,7 @@ Partial Class Main
         Me.tsmiHelp.AccessibleDescription = "online_help"
         Me.tsmiHelp.Name = "tsmiHelp"
         Me.tsmiHelp.ShortcutKeyDisplayString = "F1"
+        Me.tsmiHelp.ShortcutKeys = System.Windows.Forms.Keys.F1
         Me.tsmiHelp.Size = New System.Drawing.Size(328, 22)
         Me.tsmiHelp.Text = "Online Help"
         '

@@ -12,6 +12,8 @@ Public Class TempUserFolders
     Public Sub PointAtTemp()
         Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Path.Combine(Root, "config"))
         Environment.SetEnvironmentVariable("XDG_DATA_HOME", Path.Combine(Root, "data"))
+        Dim stubs As String = Path.GetFullPath(Path.Combine(TestContext.CurrentContext.TestDirectory, "..", "..", "..", "..", "stubs"))
+        Environment.SetEnvironmentVariable("PATH", stubs & Path.PathSeparator & Environment.GetEnvironmentVariable("PATH"))
     End Sub
 
     <OneTimeTearDown>
