@@ -292,7 +292,7 @@ Partial Public Class Main
         tbName.SelectAll()
     End Sub
 
-    Private Sub sc1_SplitterMoved(ByVal sender As Object, ByVal e As System.Windows.Forms.SplitterEventArgs)
+    Private Sub sc1_SplitterMoved(ByVal sender As Object, ByVal e As System.Windows.Forms.SplitterEventArgs) Handles sc1.SplitterMoved
         If Not startPath Like "*Debug" Then
             On Error Resume Next
         End If
@@ -332,7 +332,7 @@ Partial Public Class Main
     Private Sub FilterTasks(ByVal began As Date, ByVal ended As Date, Optional ByVal status As String = "", Optional name As String = "")
         LoadTasks(tv.SelectedNode.Name)
         With tlv
-            For Each lvi As ListViewItem In .Items
+            For Each lvi As ListViewItem In .Items.Cast(Of ListViewItem).ToArray()
                 ' The start time is stored as a fixed-width string. Year, month, day, hour, minute
                 ' and second are read at offsets 0, 5, 8, 11, 14 and 17. A value of "-" means the
                 ' task never began, and such a task passes the date test.

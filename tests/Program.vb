@@ -57,6 +57,9 @@ Public Module Program
         Return New Uri(file).AbsoluteUri
     End Function
 
+    ''' <summary>The folder that Answering picks in a folder dialog.</summary>
+    Public FolderToPick As String
+
     ''' <summary>
     ''' Runs act and answers each message box it opens with the next answer (OK when none is left);
     ''' returns the texts the boxes showed.
@@ -66,6 +69,12 @@ Public Module Program
         Dim timer As New Timer With {.Interval = 50}
         AddHandler timer.Tick,
             Sub()
+                Dim browser As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType().Name = "DialogForm" AndAlso f.Visible)
+                If browser IsNot Nothing Then
+                    CType(browser.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(browser), FolderBrowserDialog).SelectedPath = FolderToPick
+                    browser.DialogResult = DialogResult.OK
+                    Return
+                End If
                 Dim box As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible)
                 If box Is Nothing Then Return
                 shown.Add(CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box)))
@@ -79,6 +88,46 @@ Public Module Program
         End Try
         Return shown
     End Function
+
+    ''' <summary>Runs open, which shows dialog modally, and fills the dialog once it is on screen.</summary>
+    Public Sub InDialog(dialog As Form, open As Action, fill As Action)
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick,
+            Sub()
+                If Not dialog.Visible Then Return
+                timer.Stop()
+                fill()
+            End Sub
+        timer.Start()
+        Try
+            open()
+        Finally
+            timer.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>Writes these task elements as tasks.xml and lists them, as selecting the root does.</summary>
+    Public Sub WriteTasks(main As Main, ParamArray tasks() As String)
+        IO.File.WriteAllText(tasksFile, "<?xml version=""1.0"" encoding=""utf-8""?><EWTC_TASKS>" & String.Join("", tasks) & "</EWTC_TASKS>")
+        main.tv.SelectedNode = Nothing
+        main.tv.SelectedNode = main.tv.Nodes(0)
+    End Sub
+
+    ''' <summary>A task element under the root; times are seconds from now, Nothing for "-".</summary>
+    Public Function TaskXml(id As String, name As String, status As String, began As Integer?, Optional ended As Integer? = Nothing,
+                            Optional lastPaused As Integer? = Nothing, Optional paused As Integer = 0) As String
+        Dim time As Func(Of Integer?, String) = Function(s) If(s.HasValue, Format(Now.AddSeconds(s.Value), "yyyy-MM-dd HH:mm:ss"), "-")
+        Return $"<{id} cate=""/C0/"" name=""{name}"" tooltip=""{name} tip"" status=""{status}"" began=""{time(began)}"" ended=""{time(ended)}"" paused=""{paused}"" last-paused=""{time(lastPaused)}"" />"
+    End Function
+
+    ''' <summary>Lets the program run, its timer ticking, for this many seconds.</summary>
+    Public Sub Pump(seconds As Double)
+        Dim until As Date = Now.AddSeconds(seconds)
+        Do While Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+    End Sub
 
     ''' <summary>Clicks the drop-down item with this text or name, as a user does.</summary>
     Public Sub Click(button As ToolStripDropDownItem, item As String)

@@ -1,0 +1,69 @@
+Imports System.Xml
+
+<TestFixture>
+Public Class CategoriesTests
+
+    ''' <summary>Opens the category dialog from the menu, types the text, picks the parent and saves; returns the messages shown.</summary>
+    Private Function SaveCategory(main As Main, item As String, text As String, Optional parent As String = Nothing) As List(Of String)
+        Dim editor As CateEditor = My.Forms.CateEditor
+        Return Answering(Sub() InDialog(editor, Sub() Click(main.tsddbCategories, item),
+            Sub()
+                editor.tbText.Text = text
+                If parent IsNot Nothing Then editor.tv.SelectedNode = editor.tv.Nodes.Find(parent, True)(0)
+                editor.bSC.PerformClick()
+                If editor.Visible Then editor.bCancel.PerformClick()
+            End Sub))
+    End Function
+
+    Private Function Load(file As String) As XmlDocument
+        Dim doc As New XmlDocument : doc.Load(file) : Return doc
+    End Function
+
+    Private Sub SelectNode(main As Main, name As String)
+        main.tv.SelectedNode = main.tv.Nodes.Find(name, True)(0)
+    End Sub
+
+    <Test>
+    Public Sub AddEditMoveAndDeleteACategory()
+        Dim main As Main = StartFresh()
+        CollectionAssert.IsEmpty(SaveCategory(main, "tsmiAddCate", "Clients"))
+        Assert.AreEqual("Clients", Load(catesFile).SelectSingleNode("/EWTC_CATES/C0/C2").Attributes("text").Value)
+        Assert.AreEqual("Clients", main.tv.Nodes.Find("C0/C2", True)(0).Text)
+        Assert.AreEqual("Clients", My.Forms.CateEditor.tv.Nodes.Find("C0/C2", True)(0).Text)
+
+        SelectNode(main, "C0/C2")
+        CollectionAssert.IsEmpty(SaveCategory(main, "tsmiEditCate", "Key clients", "C0/C1"))
+        Dim cates As XmlDocument = Load(catesFile)
+        Assert.IsNull(cates.SelectSingleNode("/EWTC_CATES/C0/C2"))
+        Assert.AreEqual("Key clients", cates.SelectSingleNode("/EWTC_CATES/C0/C1/C0").Attributes("text").Value)
+        Assert.AreEqual("Key clients", main.tv.Nodes.Find("C0/C1/C0", True)(0).Text)
+
+        SelectNode(main, "C0/C0")
+        CollectionAssert.AreEqual({Nosa("del_cate")}, Answering(Sub() Click(main.tsddbCategories, "tsmiDelCate"), DialogResult.Yes))
+        Assert.IsNull(Load(catesFile).SelectSingleNode("/EWTC_CATES/C0/C0"))
+        Assert.AreEqual("/C0/", Load(tasksFile)("EWTC_TASKS")("T0").GetAttribute("cate"))
+        Assert.AreEqual("C0", main.tv.SelectedNode.Name)
+    End Sub
+
+    <Test>
+    Public Sub RefusesEmptyTextAQuoteADuplicateASixthLevelAndDeletingTheRoot()
+        Dim main As Main = StartFresh()
+        CollectionAssert.AreEqual({Nosa("fill_text")}, SaveCategory(main, "tsmiAddCate", " "))
+        CollectionAssert.AreEqual({Nosa("ewtc_quote")}, SaveCategory(main, "tsmiAddCate", "Say ""hi"""))
+        CollectionAssert.AreEqual({Nosa("dup_cate")}, SaveCategory(main, "tsmiAddCate", "life"))
+        Assert.AreEqual(3, main.tv.GetNodeCount(True))
+
+        Dim name As String = "C0"
+        For level As Integer = 1 To 4
+            CollectionAssert.IsEmpty(SaveCategory(main, "tsmiAddCate", "Level " & level))
+            name &= If(level = 1, "/C2", "/C0")
+            SelectNode(main, name)
+        Next
+        CollectionAssert.AreEqual({Nosa("max_level")}, Answering(Sub() Click(main.tsddbCategories, "tsmiAddCate")))
+        Assert.AreEqual(7, main.tv.GetNodeCount(True))
+
+        SelectNode(main, "C0")
+        CollectionAssert.AreEqual({Nosa("root_cate")}, Answering(Sub() Click(main.tsddbCategories, "tsmiDelCate")))
+        Assert.IsNotNull(Load(catesFile).SelectSingleNode("/EWTC_CATES/C0"))
+    End Sub
+End Class
