@@ -71,12 +71,17 @@ Public Class LinksTests
     End Sub
 
     <Test>
-    Public Sub SilentCheckShowsAndOpensNothingWhetherTheVersionIsSameOrUnreachable()
+    Public Sub SilentCheckAtStartAsksOnlyAboutANewerVersion()
         StartFresh()
-        My.Settings.u_ver = TempFile("ver.txt", "9.0")
-        CollectionAssert.IsEmpty(Answering(Sub() CheckLatestVer(True)))
+        CollectionAssert.IsEmpty(Answering(Sub() Pump(0.5)))
+        CloseMain()
         My.Settings.u_ver = TempFile("ver.txt", "9.0").Replace("ver.txt", "missing.txt")
-        CollectionAssert.IsEmpty(Answering(Sub() CheckLatestVer(True)))
+        Start()
+        CollectionAssert.IsEmpty(Answering(Sub() Pump(0.5)))
+        CloseMain()
+        My.Settings.u_ver = TempFile("ver.txt", "9.1")
+        Start()
+        CollectionAssert.AreEqual({Nosa("new_ver_found")}, Answering(Sub() Pump(0.5), DialogResult.Cancel))
         Assert.IsFalse(File.Exists(_log))
     End Sub
 

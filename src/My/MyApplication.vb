@@ -49,13 +49,15 @@ Partial Friend Class MyApplication
             InitSettings()
         End If
 
-        Dim myT As New Threading.Thread(AddressOf CheckLatestVerOnStartup)
-        myT.Start()
+        ' Mono's Windows Forms cannot show the check's message box from a thread of its own, so the
+        ' check is posted to this thread and runs once the main window's message loop has started.
+        Dim ui As New Windows.Forms.WindowsFormsSynchronizationContext()
+        ui.Post(AddressOf CheckLatestVerOnStartup, Nothing)
     End Sub
 
-    Private Sub CheckLatestVerOnStartup()
+    Private Sub CheckLatestVerOnStartup(state As Object)
         ' A start folder ending in Debug lets version-check errors surface; elsewhere they are
-        ' suppressed so a failed check cannot crash the thread.
+        ' suppressed so a failed check cannot stop the program.
         If startPath Like "*Debug" Then
             On Error GoTo 0
         Else
