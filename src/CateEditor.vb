@@ -82,7 +82,7 @@ Public Class CateEditor
         If startPath Like "*Debug" = False Then On Error Resume Next
         ' Save & add stays open in add mode under the same parent; Save & close closes. A failed
         ' save does neither.
-        With CType(sender, Control) : If SaveCate() Then If .Name = "bSA" Then Me.Text = Nosa("add_cate") : tbText.Text = "" : tbTooltip.Text = "" : tlv.Items(0).Selected = True : tbText.Select() : Me.Tag = "A" Else : Close()
+        With CType(sender, Control) : If SaveCate() Then If .Name = "bSA" Then Me.Text = Nosa("add_cate") : tbText.Text = "" : tbTooltip.Text = "" : tlv.Items(0).Selected = True : tbText.Select() : Me.Tag = "A" Else Close()
         End With
     End Sub
 

@@ -46,6 +46,24 @@ Public Class CategoriesTests
     End Sub
 
     <Test>
+    Public Sub SaveAndAddKeepsTheDialogOpenForTheNextCategory()
+        Dim main As Main = StartFresh()
+        Dim editor As CateEditor = My.Forms.CateEditor
+        Dim openAfterAdd As Boolean
+        InDialog(editor, Sub() Click(main.tsddbCategories, "tsmiAddCate"),
+            Sub()
+                editor.tbText.Text = "One"
+                editor.bSA.PerformClick()
+                openAfterAdd = editor.Visible
+                editor.tbText.Text = "Two"
+                editor.bSC.PerformClick()
+            End Sub)
+        Assert.IsTrue(openAfterAdd)
+        Assert.IsFalse(editor.Visible)
+        Assert.AreEqual({"One", "Two"}, {main.tv.Nodes.Find("C0/C2", True)(0).Text, main.tv.Nodes.Find("C0/C3", True)(0).Text})
+    End Sub
+
+    <Test>
     Public Sub RefusesEmptyTextAQuoteADuplicateASixthLevelAndDeletingTheRoot()
         Dim main As Main = StartFresh()
         CollectionAssert.AreEqual({Nosa("fill_text")}, SaveCategory(main, "tsmiAddCate", " "))
