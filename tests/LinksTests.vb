@@ -26,7 +26,7 @@ Public Class LinksTests
     End Function
 
     <Test>
-    Public Sub HelpAndDonateHandTheLanguagesOwnAddressOrTheDefault()
+    Public Sub HelpDonateAndTranslateHandTheLanguagesOwnAddressOrTheDefault()
         Dim main As Main = StartFresh()
         Click(main.tsddbLang, "Deutsch")
         Click(main.tsddbHelp, "tsmiHelp")
@@ -35,7 +35,9 @@ Public Class LinksTests
         Click(main.tsddbHelp, "tsmiHelp")
         Click(main.tsddbLang, "简体中文")
         main.tsbDonate.PerformClick()
-        CollectionAssert.AreEquivalent({My.Settings.u_help_de, My.Settings.u_pp, My.Settings.u_help, My.Settings.u_pp_sc}, Opened(4))
+        Click(main.tsddbLang, Nosa("translate"))
+        Assert.AreEqual("sc", My.Settings.lang)
+        CollectionAssert.AreEquivalent({My.Settings.u_help_de, My.Settings.u_pp, My.Settings.u_help, My.Settings.u_pp_sc, My.Settings.u_translate}, Opened(5))
     End Sub
 
     <Test>
