@@ -95,7 +95,7 @@ Public Class CateEditor
             Dim sn As TreeNode = tv.SelectedNode, x As New Xml.XmlDocument : x.Load(catesFile)
             ' Node names hold the element path below EWTC_CATES, such as C0/C2, so they double as
             ' XPath.
-            Dim cate As Xml.XmlNode = x.SelectSingleNode("/EWTC_CATES/" & sn.Name), res As Boolean = False
+            Dim cate As Xml.XmlNode = x.SelectSingleNode("/EWTC_CATES/" & sn.Name), res As Boolean = False, moved As Xml.XmlNode = Nothing
             If Me.Tag.ToString = "A" Then
 Loop1:
                 Dim title As String = String.Empty
@@ -108,6 +108,15 @@ Loop1:
                     .SetAttribute("tooltip", tbTooltip.Text.Trim)
                     .SetAttribute("icon", tlv.SelectedItems(0).Index.ToString)
                 End With
+                If res Then
+                    ' A moved category takes its subcategories along, and its tasks and theirs
+                    ' get the new path.
+                    While moved.HasChildNodes : cate(title).AppendChild(moved.FirstChild) : End While
+                    Dim xt As New Xml.XmlDocument : xt.Load(tasksFile)
+                    For Each xe As Xml.XmlElement In xt("EWTC_TASKS").SelectNodes("*[starts-with(@cate, '/" & Main.tv.SelectedNode.Name & "/')]")
+                        xe.SetAttribute("cate", "/" & sn.Name & "/" & title & xe.GetAttribute("cate").Substring(Main.tv.SelectedNode.Name.Length + 1))
+                    Next : xt.Save(tasksFile)
+                End If
                 x.Save(catesFile) : LoadCategories(tv) : LoadCategories(Main.tv) : tv.SelectedNode = tv.Nodes.Find(sn.Name, True)(0)
                 If res = True Then Main.tv.SelectedNode = Main.tv.Nodes.Find(sn.Name & "/" & title, True)(0) Else Main.tv.SelectedNode = Main.tv.Nodes.Find(sn.Name, True)(0)
             Else
@@ -121,7 +130,7 @@ Loop1:
                 Else
                     ' A move deletes the old element and re-adds it through Loop1, so it gets a
                     ' new name and res selects it there.
-                    x.SelectSingleNode("/EWTC_CATES/" & Main.tv.SelectedNode.Parent.Name).RemoveChild(x.SelectSingleNode("/EWTC_CATES/" & Main.tv.SelectedNode.Name))
+                    moved = x.SelectSingleNode("/EWTC_CATES/" & Main.tv.SelectedNode.Parent.Name).RemoveChild(x.SelectSingleNode("/EWTC_CATES/" & Main.tv.SelectedNode.Name))
                     res = True : GoTo Loop1
                 End If
             End If

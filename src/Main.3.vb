@@ -248,9 +248,9 @@ Partial Public Class Main
         Try
             tlv.Items.Clear()
             doc.Load(Declarer.tasksFile)
-            ' Categories are stored in the cate attribute wrapped in slashes, so matching "/name/"
-            ' keeps one category from matching another whose name merely contains it.
-            xml2 = doc("EWTC_TASKS").SelectNodes("*[contains(@cate, '/" & cate & "/')]")
+            ' Categories are stored in the cate attribute as whole paths wrapped in slashes, so
+            ' paths starting with "/name/" are the category's own tasks and its subcategories'.
+            xml2 = doc("EWTC_TASKS").SelectNodes("*[starts-with(@cate, '/" & cate & "/')]")
             For Each xml1 As XmlNode In xml2
                 status1 = xml1.Attributes("status").Value
                 date1 = xml1.Attributes("began").Value

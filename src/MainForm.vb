@@ -70,11 +70,11 @@ Partial Public Class Main
                     xNC.RemoveChild(
                         xD1.SelectSingleNode("/EWTC_CATES/" & oldNode.Name))
                     xD1.Save(catesFile)
-                    ' Every task whose cate path contains the deleted segment is moved to the
+                    ' Every task whose cate path starts with the deleted path is moved to the
                     ' parent, including tasks in deeper subcategories. For example, "/a/b/c/"
-                    ' contains "/b/" and becomes "/a/".
+                    ' starts with "/a/b/" and becomes "/a/".
                     Dim xNL As XmlNodeList = xd("EWTC_TASKS"). _
-                        SelectNodes("*[contains(@cate, '/" & oldNode.Name & "/')]")
+                        SelectNodes("*[starts-with(@cate, '/" & oldNode.Name & "/')]")
                     For Each xNT As XmlNode In xNL
                         CType(xNT, XmlElement).SetAttribute( _
                             "cate", "/" & _

@@ -136,7 +136,8 @@ Public Class TaskEditor
             MsgBox(Nosa("ewtc_quote1"), vbInformation)
             tbTask.Select()
         Else
-            If rbPlan.Checked Then
+            ' An edit cannot change the start time, so only an add checks the plan.
+            If Me.Tag.ToString = "A" AndAlso rbPlan.Checked Then
                 ' Date comes from dtpD, time of day from dtpT.
                 Dim plannedStart As New DateTime(dtpD.Value.Year, dtpD.Value.Month, dtpD.Value.Day, dtpT.Value.Hour, dtpT.Value.Minute, dtpT.Value.Second)
 

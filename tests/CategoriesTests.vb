@@ -45,6 +45,40 @@ Public Class CategoriesTests
         Assert.AreEqual("C0", main.tv.SelectedNode.Name)
     End Sub
 
+    ''' <summary>A started task element in this category path.</summary>
+    Private Function TaskIn(id As String, name As String, path As String) As String
+        Return TaskXml(id, name, "S", -60).Replace("cate=""/C0/""", $"cate=""/{path}/""")
+    End Function
+
+    Private Function Listed(main As Main, name As String) As String()
+        SelectNode(main, name)
+        Return main.tlv.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).OrderBy(Function(t) t).ToArray()
+    End Function
+
+    <Test>
+    Public Sub ACategoryListsDeletesAndMovesItsOwnTasksAndSubcategories()
+        Dim main As Main = StartFresh()
+        SelectNode(main, "C0/C0") : SaveCategory(main, "tsmiAddCate", "Alpha")
+        SelectNode(main, "C0/C0/C0") : SaveCategory(main, "tsmiAddCate", "Beta") : SaveCategory(main, "tsmiAddCate", "Gamma")
+        WriteTasks(main, TaskIn("T0", "Gamma task", "C0/C0/C0/C1"), TaskIn("T1", "Life task", "C0/C1"), TaskIn("T2", "Beta task", "C0/C0/C0/C0"))
+        Assert.AreEqual({"Life task"}, Listed(main, "C0/C1"))
+        Assert.AreEqual({"Beta task", "Gamma task"}, Listed(main, "C0/C0/C0"))
+
+        SelectNode(main, "C0/C1")
+        Answering(Sub() Click(main.tsddbCategories, "tsmiDelCate"), DialogResult.Yes)
+        Dim tasks As XmlDocument = Load(tasksFile)
+        Assert.AreEqual({"/C0/", "/C0/C0/C0/C1/"}, {tasks("EWTC_TASKS")("T1").GetAttribute("cate"), tasks("EWTC_TASKS")("T0").GetAttribute("cate")})
+
+        SelectNode(main, "C0/C0/C0")
+        CollectionAssert.IsEmpty(SaveCategory(main, "tsmiEditCate", "Alpha", "C0"))
+        Assert.AreEqual({"Beta", "Gamma"}, main.tv.Nodes.Find("C0/C1", True)(0).Nodes.Cast(Of TreeNode).Select(Function(n) n.Text).ToArray())
+        Assert.AreEqual("/C0/C1/C1/", Load(tasksFile)("EWTC_TASKS")("T0").GetAttribute("cate"))
+        Dim all As String() = Nothing
+        CollectionAssert.IsEmpty(Answering(Sub() all = Listed(main, "C0")))
+        Assert.AreEqual({"Beta task", "Gamma task", "Life task"}, all)
+        Assert.AreEqual({"Beta task", "Gamma task"}, Listed(main, "C0/C1"))
+    End Sub
+
     <Test>
     Public Sub SaveAndAddKeepsTheDialogOpenForTheNextCategory()
         Dim main As Main = StartFresh()

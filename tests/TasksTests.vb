@@ -46,12 +46,16 @@ Public Class TasksTests
     End Sub
 
     <Test>
-    Public Sub RefusesAnEmptyNameAQuoteAndAPlannedTimeInThePast()
+    Public Sub RefusesAnEmptyNameAQuoteAndAPlannedTimeInThePastButNotInALaterEdit()
         Dim main As Main = StartFresh()
         Dim editor As TaskEditor = My.Forms.TaskEditor
         CollectionAssert.AreEqual({Nosa("fill_task")}, SaveTask(main, "tsmiAddTask", "  "))
         CollectionAssert.AreEqual({Nosa("ewtc_quote1")}, SaveTask(main, "tsmiAddTask", "Say ""hi"""))
-        CollectionAssert.AreEqual({Nosa("plan_less")}, SaveTask(main, "tsmiAddTask", "Late", editor.rbPlan, Now.AddHours(-1)))
+        CollectionAssert.AreEqual({Nosa("plan_less")}, SaveTask(main, "tsmiAddTask", "Late", editor.rbPlan, Now.AddDays(-1)))
         Assert.IsNull(Task("T1"))
+
+        main.tlv.Items.Find("T0", False)(0).Selected = True
+        CollectionAssert.IsEmpty(SaveTask(main, "tsmiEditTask", "Renamed"))
+        Assert.AreEqual("Renamed", Task("T0").GetAttribute("name"))
     End Sub
 End Class
