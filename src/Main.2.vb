@@ -68,6 +68,7 @@ Partial Public Class Main
 
 
             sc1.SplitterDistance = .splitter_distance
+            t.Interval = .refresh * 1000
         End With
 
         ' Index 3 is the collection position, not the DisplayIndex, so the reordering above does

@@ -352,6 +352,7 @@ Partial Public Class Main
                         ' XML element name.
                         DirectCast(doc("EWTC_TASKS")(tlvi.Name), XmlElement).SetAttribute("status", "S")
                         tlvi.SubItems(2).Text = SelfService.Nosa("started2")
+                        tlvi.ForeColor = Color.FromArgb(My.Settings.started)
                         doc.Save(Declarer.tasksFile)
                     End If
                 End If

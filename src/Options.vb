@@ -7,6 +7,7 @@ Public Class Options
         ' Outside a path ending in "Debug", any failing statement is skipped silently, so a bad
         ' font or setting never stops the dialog.
         If Not startPath Like "*Debug" Then On Error Resume Next
+        cbFontName.Items.Clear()
         For Each ff As FontFamily In New System.Drawing.Text.InstalledFontCollection().Families
             cbFontName.Items.Add(ff.Name)
         Next
@@ -48,10 +49,9 @@ Public Class Options
         Select Case c.Name
             Case "bStarted", "bPaused", "bFinished", "bWait"
                 Dim cd As New ColorDialog
-                cd.Color = c.ForeColor : cd.AllowFullOpen = False : cd.ShowDialog()
-                ' ShowDialog's result is not checked, because a cancelled dialog leaves Color at
-                ' the value set above, so nothing changes.
-                If Not (cd.Color = c.ForeColor) Then c.ForeColor = cd.Color
+                cd.Color = c.ForeColor : cd.AllowFullOpen = False
+                ' Only OK applies the colour: a cancelled dialog may still hold a clicked swatch.
+                If cd.ShowDialog() = DialogResult.OK Then c.ForeColor = cd.Color
             Case "cbFontName", "nudSize"
                 If cbFontName.Text.Length > 0 AndAlso nudSize.Value > 0 Then
                     Dim ff As New FontFamily(cbFontName.Text)

@@ -31,8 +31,18 @@ Public Class CountersTests
         Assert.AreEqual(Nosa("wait"), main.tlv.Items(0).SubItems(2).Text)
         Pump(2.5)
         Assert.AreEqual(Nosa("started2"), main.tlv.Items(0).SubItems(2).Text)
+        Assert.AreEqual(My.Settings.started, main.tlv.Items(0).ForeColor.ToArgb())
         Dim doc As New XmlDocument : doc.Load(tasksFile)
         Assert.AreEqual("S", doc("EWTC_TASKS")("T0").GetAttribute("status"))
         StringAssert.Contains("0 Waiting | 1 Started", main.lStatistics.Text)
+    End Sub
+
+    <Test>
+    Public Sub TheSavedRefreshIntervalIsInForceFromTheStart()
+        StartFresh()
+        My.Settings.refresh = 10 : My.Settings.Save()
+        CloseMain()
+        My.Settings.Reload()
+        Assert.AreEqual(10000, Start().t.Interval)
     End Sub
 End Class

@@ -38,10 +38,13 @@ Public Class DataTests
         Dim main As Main = StartFresh()
         WriteTasks(main, TaskXml("T0", "Held", "P", -20000, lastPaused:=-20000 + 5400))
         Dim options As Options = My.Forms.Options
-        Dim font As String = Nothing
+        Dim font As String = Nothing, wait As Integer = My.Settings.wait
         InDialog(options, Sub() Click(main.tsddbTools, "tsmiOpt"),
             Sub()
-                options.bPaused.ForeColor = Color.Red
+                Answering(Sub() options.bPaused.PerformClick())
+                ColorAnswer = DialogResult.Cancel
+                Answering(Sub() options.bWait.PerformClick())
+                ColorAnswer = DialogResult.OK
                 font = options.cbFontName.Items(0).ToString()
                 options.cbFontName.Text = font
                 options.nudSize.Value = 12
@@ -49,9 +52,9 @@ Public Class DataTests
                 options.nudRef.Value = 5
                 options.bSC.PerformClick()
             End Sub)
-        Assert.AreEqual({Color.Red.ToArgb(), 12, 3, 5}, {My.Settings.paused, My.Settings.font_size, My.Settings.hours, My.Settings.refresh})
+        Assert.AreEqual({Color.Blue.ToArgb(), wait, 12, 3, 5}, {My.Settings.paused, My.Settings.wait, My.Settings.font_size, My.Settings.hours, My.Settings.refresh})
         Assert.AreEqual(font, My.Settings.font_name)
-        Assert.AreEqual(Color.Red.ToArgb(), main.tlv.Items(0).ForeColor.ToArgb())
+        Assert.AreEqual(Color.Blue.ToArgb(), main.tlv.Items(0).ForeColor.ToArgb())
         Assert.AreEqual(16, main.tlv.Font.Size)
         Assert.AreEqual(font, main.tlv.Font.Name)
         Assert.AreEqual("1.5", main.tlv.Items(0).SubItems(9).Text)

@@ -60,6 +60,9 @@ Public Module Program
     ''' <summary>The folder that Answering picks in a folder dialog.</summary>
     Public FolderToPick As String
 
+    ''' <summary>How Answering closes a colour dialog, after it picks blue there.</summary>
+    Public ColorAnswer As DialogResult = DialogResult.OK
+
     ''' <summary>
     ''' Runs act and answers each message box it opens with the next answer (OK when none is left);
     ''' returns the texts the boxes showed.
@@ -71,7 +74,9 @@ Public Module Program
             Sub()
                 Dim browser As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType().Name = "DialogForm" AndAlso f.Visible)
                 If browser IsNot Nothing Then
-                    CType(browser.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(browser), FolderBrowserDialog).SelectedPath = FolderToPick
+                    Dim owner As Object = browser.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(browser)
+                    If TypeOf owner Is ColorDialog Then CType(owner, ColorDialog).Color = Color.Blue : browser.DialogResult = ColorAnswer : Return
+                    CType(owner, FolderBrowserDialog).SelectedPath = FolderToPick
                     browser.DialogResult = DialogResult.OK
                     Return
                 End If
