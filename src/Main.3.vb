@@ -324,6 +324,9 @@ Partial Public Class Main
                 End If
 
             Next
+            ' Each row was placed as it was added, before its cells were filled, so the list is
+            ' sorted again now that they are.
+            tlv.Sort()
         Catch ex As Exception : MsgBox(SelfService.Nosa("inter_err") & ex.Message & ControlChars.NewLine & SelfService.Nosa("check_data") & Declarer.tasksFile, MsgBoxStyle.Exclamation)
         End Try
     End Sub

@@ -33,6 +33,21 @@ Public Class ListTests
     End Sub
 
     <Test>
+    Public Sub AStartAndAReloadListTheTasksInTheOrderTheHeaderArrowShows()
+        Dim main As Main = StartFresh()
+        WriteTasks(main, TaskXml("T0", "Middle", "P", -3600, lastPaused:=-60), TaskXml("T1", "Never", "W", Nothing),
+                   TaskXml("T2", "Newest", "S", -100), TaskXml("T3", "Oldest", "F", -20000, ended:=-10000))
+        CloseMain()
+        main = Start()
+        Assert.AreEqual({"Newest", "Middle", "Oldest", "Never"}, Order(main))
+        main.tv.SelectedNode = main.tv.Nodes(0).Nodes(0)
+        main.tv.SelectedNode = main.tv.Nodes(0)
+        Assert.AreEqual({"Newest", "Middle", "Oldest", "Never"}, Order(main))
+        Raise(main.tlv, "OnColumnClick", New ColumnClickEventArgs(3))
+        Assert.AreEqual({"Never", "Oldest", "Middle", "Newest"}, Order(main))
+    End Sub
+
+    <Test>
     Public Sub CopyPutsTheTasksAndTheStatisticsOnTheClipboard()
         Dim main As Main = StartFresh()
         WriteTasks(main, TaskXml("T0", "Alpha", "P", -120, lastPaused:=-60), TaskXml("T1", "Beta", "W", Nothing))
