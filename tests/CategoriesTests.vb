@@ -45,11 +45,6 @@ Public Class CategoriesTests
         Assert.AreEqual("C0", main.tv.SelectedNode.Name)
     End Sub
 
-    ''' <summary>A started task element in this category path.</summary>
-    Private Function TaskIn(id As String, name As String, path As String) As String
-        Return TaskXml(id, name, "S", -60).Replace("cate=""/C0/""", $"cate=""/{path}/""")
-    End Function
-
     Private Function Listed(main As Main, name As String) As String()
         SelectNode(main, name)
         Return main.tlv.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).OrderBy(Function(t) t).ToArray()
@@ -60,7 +55,8 @@ Public Class CategoriesTests
         Dim main As Main = StartFresh()
         SelectNode(main, "C0/C0") : SaveCategory(main, "tsmiAddCate", "Alpha")
         SelectNode(main, "C0/C0/C0") : SaveCategory(main, "tsmiAddCate", "Beta") : SaveCategory(main, "tsmiAddCate", "Gamma")
-        WriteTasks(main, TaskIn("T0", "Gamma task", "C0/C0/C0/C1"), TaskIn("T1", "Life task", "C0/C1"), TaskIn("T2", "Beta task", "C0/C0/C0/C0"))
+        WriteTasks(main, TaskXml("T0", "Gamma task", "S", -60, path:="C0/C0/C0/C1"), TaskXml("T1", "Life task", "S", -60, path:="C0/C1"),
+                   TaskXml("T2", "Beta task", "S", -60, path:="C0/C0/C0/C0"))
         Assert.AreEqual({"Life task"}, Listed(main, "C0/C1"))
         Assert.AreEqual({"Beta task", "Gamma task"}, Listed(main, "C0/C0/C0"))
 

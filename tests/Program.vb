@@ -118,11 +118,11 @@ Public Module Program
         main.tv.SelectedNode = main.tv.Nodes(0)
     End Sub
 
-    ''' <summary>A task element under the root; times are seconds from now, Nothing for "-".</summary>
+    ''' <summary>A task element in the category at path, the root by default; times are seconds from now, Nothing for "-".</summary>
     Public Function TaskXml(id As String, name As String, status As String, began As Integer?, Optional ended As Integer? = Nothing,
-                            Optional lastPaused As Integer? = Nothing, Optional paused As Integer = 0) As String
+                            Optional lastPaused As Integer? = Nothing, Optional paused As Integer = 0, Optional path As String = "C0") As String
         Dim time As Func(Of Integer?, String) = Function(s) If(s.HasValue, Format(Now.AddSeconds(s.Value), "yyyy-MM-dd HH:mm:ss"), "-")
-        Return $"<{id} cate=""/C0/"" name=""{name}"" tooltip=""{name} tip"" status=""{status}"" began=""{time(began)}"" ended=""{time(ended)}"" paused=""{paused}"" last-paused=""{time(lastPaused)}"" />"
+        Return $"<{id} cate=""/{path}/"" name=""{name}"" tooltip=""{name} tip"" status=""{status}"" began=""{time(began)}"" ended=""{time(ended)}"" paused=""{paused}"" last-paused=""{time(lastPaused)}"" />"
     End Function
 
     ''' <summary>Lets the program run, its timer ticking, for this many seconds.</summary>
