@@ -38,7 +38,7 @@ Public Class Options
             ' style fall back to Italic, because Font throws on a style the family lacks.
             lPreview.Font = New Font(ff, nudSize.Value / 72 * 96, _
             CInt(IIf(ff.IsStyleAvailable(FontStyle.Regular), _
-            FontStyle.Regular, FontStyle.Italic)), GraphicsUnit.Point)
+            FontStyle.Regular, FontStyle.Italic)), GraphicsUnit.Pixel)
         End With
     End Sub
     Private Sub Options_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
@@ -57,7 +57,7 @@ Public Class Options
                     Dim ff As New FontFamily(cbFontName.Text)
                     lPreview.Font = New Font(ff, nudSize.Value / 72 * 96, _
                     CInt(IIf(ff.IsStyleAvailable(FontStyle.Regular), _
-                    FontStyle.Regular, FontStyle.Italic)), GraphicsUnit.Point)
+                    FontStyle.Regular, FontStyle.Italic)), GraphicsUnit.Pixel)
                 End If
         End Select
     End Sub
@@ -91,7 +91,7 @@ Public Class Options
             Next
             Dim ff As New FontFamily(cbFontName.Text)
             With Main
-                ' The same 96/72 scaling is used here, but with pixel units.
+                ' The same 96/72 scaling in pixels as the preview.
                 .tlv.Font = New Font(ff, nudSize.Value / 72 * 96, CInt(IIf(ff.IsStyleAvailable(FontStyle.Regular), FontStyle.Regular, FontStyle.Italic)), GraphicsUnit.Pixel)
                 .tlvS.Font = .tlv.Font
                 .lTestHeight.Font = .tlv.Font

@@ -38,7 +38,7 @@ Public Class DataTests
         Dim main As Main = StartFresh()
         WriteTasks(main, TaskXml("T0", "Held", "P", -20000, lastPaused:=-20000 + 5400))
         Dim options As Options = My.Forms.Options
-        Dim font As String = Nothing, wait As Integer = My.Settings.wait
+        Dim font As String = Nothing, wait As Integer = My.Settings.wait, preview As Single, reopened As Single
         InDialog(options, Sub() Click(main.tsddbTools, "tsmiOpt"),
             Sub()
                 Answering(Sub() options.bPaused.PerformClick())
@@ -48,6 +48,7 @@ Public Class DataTests
                 font = options.cbFontName.Items(0).ToString()
                 options.cbFontName.Text = font
                 options.nudSize.Value = 12
+                preview = options.lPreview.Font.SizeInPoints
                 options.nudH.Value = 3
                 options.nudRef.Value = 5
                 options.bSC.PerformClick()
@@ -62,9 +63,11 @@ Public Class DataTests
 
         InDialog(options, Sub() Click(main.tsddbTools, "tsmiOpt"),
             Sub()
+                reopened = options.lPreview.Font.SizeInPoints
                 options.bRestore.PerformClick()
                 options.bCancel.PerformClick()
             End Sub)
+        Assert.AreEqual({12, 12}, {preview, reopened})
         Assert.AreEqual({-16472592, 10, 1, 1}, {My.Settings.paused, My.Settings.font_size, My.Settings.hours, My.Settings.refresh})
         Assert.AreEqual(CSng(10 / 72 * 96), main.tlv.Font.Size)
         Assert.AreEqual(1000, main.t.Interval)
