@@ -372,9 +372,9 @@ Partial Public Class Main
                     End Select
                 End If
                 If name.Length > 0 Then
-                    ' The name test is a case-insensitive substring test. Because it uses Like,
-                    ' the characters *, ?, # and [ typed in the name act as pattern characters.
-                    If Not lvi.Text.ToLower Like $"*{name.ToLower}*" Then
+                    ' The name test is a case-insensitive substring test; *, ?, # and [ are
+                    ' matched as typed.
+                    If Not lvi.Text.ToLower.Contains(name.ToLower) Then
                         lvi.Remove()
                         Continue For
                     End If

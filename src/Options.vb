@@ -48,10 +48,11 @@ Public Class Options
         Dim c As Control = CType(sender, Control)
         Select Case c.Name
             Case "bStarted", "bPaused", "bFinished", "bWait"
-                Dim cd As New ColorDialog
-                cd.Color = c.ForeColor : cd.AllowFullOpen = False
-                ' Only OK applies the colour: a cancelled dialog may still hold a clicked swatch.
-                If cd.ShowDialog() = DialogResult.OK Then c.ForeColor = cd.Color
+                Using cd As New ColorDialog
+                    cd.Color = c.ForeColor : cd.AllowFullOpen = False
+                    ' Only OK applies the colour: a cancelled dialog may still hold a clicked swatch.
+                    If cd.ShowDialog() = DialogResult.OK Then c.ForeColor = cd.Color
+                End Using
             Case "cbFontName", "nudSize"
                 If cbFontName.Text.Length > 0 AndAlso nudSize.Value > 0 Then
                     Dim ff As New FontFamily(cbFontName.Text)

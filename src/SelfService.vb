@@ -4,7 +4,7 @@ Friend Module SelfService
 
     Sub CheckLatestVer(Optional ByVal silent As Boolean = False)
         Dim lv As String = String.Empty
-        With New Net.WebClient
+        Using wc As New Net.WebClient : With wc
             Dim cnte As String = Nosa("cannot_connect") & vbNewLine & vbNewLine & Nosa("set_proxy")
             Try
                 lv = .DownloadString(My.Settings.u_ver)
@@ -30,7 +30,7 @@ Friend Module SelfService
             Catch ex As Exception
                 If Not silent Then MsgBox(cnte, MsgBoxStyle.Exclamation)
             End Try
-        End With
+        End With : End Using
     End Sub
 
     Sub SetCounter(ByRef l As ListViewItem)
