@@ -52,16 +52,16 @@ Partial Public Class About
     Private Sub LoadLangText()
         If Not Declarer.startPath Like "*Debug" Then On Error Resume Next
 
-        Me.Text = Nosa("about") & "Easy Work Time Calculator"
-        lMember.Text = Nosa("ph_solution")
-        lVer.Text = Nosa("version") & "9.0 (" & Nosa("build") & "069)"
-        lCopyright.Text = Nosa("copyright") & "2004-2020 ZaldaNor Software Limited. " & Nosa("rights")
+        Me.Text = LangText("about") & "Easy Work Time Calculator"
+        lMember.Text = LangText("ph_solution")
+        lVer.Text = LangText("version") & "9.0 (" & LangText("build") & "069)"
+        lCopyright.Text = LangText("copyright") & "2004-2020 ZaldaNor Software Limited. " & LangText("rights")
 
-        tt.SetToolTip(pbCompLogo, Nosa("comp_home"))
-        tt.SetToolTip(pbProdLogo, Nosa("prod_home"))
+        tt.SetToolTip(pbCompLogo, LangText("comp_home"))
+        tt.SetToolTip(pbProdLogo, LangText("prod_home"))
         ' AccessibleDescription doubles as the lookup key "donate"; editing it changes the
         ' translated text.
-        llDonate.Text = "# " & Nosa(llDonate.AccessibleDescription) & " #"
+        llDonate.Text = "# " & LangText(llDonate.AccessibleDescription) & " #"
         ' Right-aligns the logo with a 3-pixel gap, e.g. 696 - 132 - 3 = 561.
         pbCompLogo.Left = p.Width - pbCompLogo.Width - 3
     End Sub

@@ -14,11 +14,11 @@ Public Class CateEditor
         ' Tag "A" adds a category under the one selected in Main.tv; any other Tag edits that
         ' selected category.
         If Me.Tag.ToString = "A" Then
-            Me.Text = Nosa("add_cate") : tbText.Text = "" : tbTooltip.Text = "" : tlv.Items(0).Selected = True
+            Me.Text = LangText("add_cate") : tbText.Text = "" : tbTooltip.Text = "" : tlv.Items(0).Selected = True
             tv.SelectedNode = tv.Nodes.Find(Main.tv.SelectedNode.Name, True)(0)
         Else
             With Main.tv.SelectedNode
-                Me.Text = Nosa("edit_cate") & .Text : tbText.Text = .Text : tbTooltip.Text = .ToolTipText : tlv.Items(.ImageIndex).Selected = True
+                Me.Text = LangText("edit_cate") & .Text : tbText.Text = .Text : tbTooltip.Text = .ToolTipText : tlv.Items(.ImageIndex).Selected = True
                 If Main.tv.SelectedNode.Level = 0 Then
                     tv.Enabled = False : lCate.Enabled = False
                 Else
@@ -35,7 +35,7 @@ Public Class CateEditor
     Private Sub LoadLangText()
         If startPath Like "*Debug" = False Then On Error Resume Next
         For Each ct As Control In Controls
-            If Not ct.AccessibleDescription Is Nothing AndAlso ct.AccessibleDescription.Length > 0 Then ct.Text = Nosa(ct.AccessibleDescription)
+            If Not ct.AccessibleDescription Is Nothing AndAlso ct.AccessibleDescription.Length > 0 Then ct.Text = LangText(ct.AccessibleDescription)
         Next
         ' Translated labels change width, so all three are right-aligned to the widest: widths 29,
         ' 45 and 30 give l1.Left = 9+240+9+(45-29) = 274.
@@ -58,9 +58,9 @@ Public Class CateEditor
         If startPath Like "*Debug" = False Then On Error Resume Next
         CheckCate = False
         If tbText.Text.Trim.Length < 1 Then
-            MsgBox(Nosa("fill_text"), 64) : tbText.Select() : Exit Function
+            MsgBox(LangText("fill_text"), 64) : tbText.Select() : Exit Function
         ElseIf tbText.Text.Contains("""") OrElse tbTooltip.Text.Contains("""") Then
-            MsgBox(Nosa("ewtc_quote"), 64) : tbText.Select() : Exit Function
+            MsgBox(LangText("ewtc_quote"), 64) : tbText.Select() : Exit Function
         Else
             ' Names compare trimmed and case-insensitive. When adding, any match is a duplicate.
             ' When editing, a match passes if it is the category itself, with the same name and
@@ -71,7 +71,7 @@ Public Class CateEditor
                     ElseIf tv.Enabled = True Then
                         If tbText.Text.ToLower.Trim <> Main.tv.SelectedNode.Text.ToLower.Trim OrElse tv.SelectedNode.Name <> Main.tv.SelectedNode.Parent.Name Then
                         Else : Continue For : End If
-                    Else : Continue For : End If : MsgBox(Nosa("dup_cate"), 64) : tbText.Select() : Exit Function
+                    Else : Continue For : End If : MsgBox(LangText("dup_cate"), 64) : tbText.Select() : Exit Function
                 End If
             Next
         End If
@@ -82,7 +82,7 @@ Public Class CateEditor
         If startPath Like "*Debug" = False Then On Error Resume Next
         ' Save & add stays open in add mode under the same parent; Save & close closes. A failed
         ' save does neither.
-        With CType(sender, Control) : If SaveCate() Then If .Name = "bSA" Then Me.Text = Nosa("add_cate") : tbText.Text = "" : tbTooltip.Text = "" : tlv.Items(0).Selected = True : tbText.Select() : Me.Tag = "A" Else Close()
+        With CType(sender, Control) : If SaveCate() Then If .Name = "bSA" Then Me.Text = LangText("add_cate") : tbText.Text = "" : tbTooltip.Text = "" : tlv.Items(0).Selected = True : tbText.Select() : Me.Tag = "A" Else Close()
         End With
     End Sub
 
@@ -136,7 +136,7 @@ Loop1:
             End If
         Catch ex As Exception
             ' Returning False after any load or save failure keeps the dialog open.
-            MsgBox(Nosa("inter_err") & ex.Message & vbCrLf & Nosa("check_data") & catesFile, 48) : Return False
+            MsgBox(LangText("inter_err") & ex.Message & vbCrLf & LangText("check_data") & catesFile, 48) : Return False
         End Try
         Return True
     End Function

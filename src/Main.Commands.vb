@@ -28,7 +28,7 @@ Partial Public Class Main
             ' These items need at least one task in the list. The copy items are included because
             ' they read every row.
             If tlv.Items.Count < 1 Then
-                MsgBox(Nosa("no_task"), MsgBoxStyle.Information) : Exit Sub
+                MsgBox(LangText("no_task"), MsgBoxStyle.Information) : Exit Sub
             End If
         End If
         ' Copy items are left out here because they copy all rows, not just the selected ones.
@@ -37,7 +37,7 @@ Partial Public Class Main
                 "tsmiDelTask", "tsmiDelTask2", "tsmiPause", "tsmiPause2", _
                 "tsmiContinue", "tsmiContinue2", "tsmiStop", "tsmiStop2") Then
             If tlv.SelectedItems.Count < 1 Then
-                MsgBox(Nosa("sel_task"), MsgBoxStyle.Information) : Exit Sub
+                MsgBox(LangText("sel_task"), MsgBoxStyle.Information) : Exit Sub
             End If
         End If
         Dim xd As New XmlDocument() : xd.Load(tasksFile)
@@ -46,7 +46,7 @@ Partial Public Class Main
                 ' Level is zero-based, so a node at Level 4 cannot take a child. This caps the
                 ' tree at five levels.
                 If tv.SelectedNode.Level >= 4 Then
-                    MsgBox(Nosa("max_level"), MsgBoxStyle.Information) : Return
+                    MsgBox(LangText("max_level"), MsgBoxStyle.Information) : Return
                 End If
                 CateEditor.Tag = "A" : CateEditor.ShowDialog(Me)
             Case "tsmiEditCate", "tsmiEditCate2"
@@ -56,9 +56,9 @@ Partial Public Class Main
                 ' The root cannot be deleted. This check also ensures that SelectedNode.Parent is
                 ' not Nothing below.
                 If oldNode.Level = 0 Then
-                    MsgBox(Nosa("root_cate"), MsgBoxStyle.Information)
+                    MsgBox(LangText("root_cate"), MsgBoxStyle.Information)
                     Exit Sub
-                ElseIf MsgBox(Nosa("del_cate"), _
+                ElseIf MsgBox(LangText("del_cate"), _
                     MsgBoxStyle.Question + MsgBoxStyle.YesNoCancel) = MsgBoxResult.Yes _
                     Then
                     Dim xD1 As New XmlDocument : xD1.Load(catesFile)
@@ -92,7 +92,7 @@ Partial Public Class Main
             Case "tsmiEditTask", "tsmiEditTask2"
                 TaskEditor.Tag = "E" : TaskEditor.ShowDialog(Me)
             Case "tsmiDelTask", "tsmiDelTask2"
-                If MsgBox(Nosa("del_tasks_p"), _
+                If MsgBox(LangText("del_tasks_p"), _
                     MsgBoxStyle.Question + MsgBoxStyle.YesNoCancel) <> _
                                 MsgBoxResult.Yes Then _
                             Exit Sub
@@ -108,8 +108,8 @@ Partial Public Class Main
                 For Each d As ListViewItem In tlv.SelectedItems
                     ' Status is matched by its localized display text. The pause time is kept in
                     ' the Tag in a fixed format so that Continue can parse it back.
-                    If d.SubItems(2).Text = Nosa("started2") Then
-                        d.SubItems(2).Text = Nosa("paused") : d.SubItems(2).Tag = _
+                    If d.SubItems(2).Text = LangText("started2") Then
+                        d.SubItems(2).Text = LangText("paused") : d.SubItems(2).Tag = _
                         Format(Now, "yyyy-MM-dd HH:mm:ss")
                         d.ForeColor = Color.FromArgb(My.Settings.paused)
                         xd("EWTC_TASKS")(d.Name).SetAttribute("status", "P")
@@ -119,14 +119,14 @@ Partial Public Class Main
                     End If
                 Next
                 ' If no selected task was started, the file is not saved.
-                If flag = False Then MsgBox(Nosa("started_p"), _
+                If flag = False Then MsgBox(LangText("started_p"), _
                     MsgBoxStyle.Information) : Exit Sub
                 xd.Save(tasksFile)
             Case "tsmiContinue", "tsmiContinue2"
                 Dim flag As Boolean = False
                 For Each d As ListViewItem In tlv.SelectedItems
-                    If d.SubItems(2).Text = Nosa("paused") Then
-                        d.SubItems(2).Text = Nosa("started2")
+                    If d.SubItems(2).Text = LangText("paused") Then
+                        d.SubItems(2).Text = LangText("started2")
                         ' The text is parsed at fixed offsets in "yyyy-MM-dd HH:mm:ss": year 0-3,
                         ' month 5-6, day 8-9, hour 11-12, minute 14-15 and second 17-18.
                         Dim cName As String = d.SubItems(2).Tag.ToString()
@@ -151,9 +151,9 @@ Partial Public Class Main
                     ' Continue also starts a waiting task that has no begin time. A task resumed
                     ' by the block above already reads "started2" here, so it is not touched
                     ' again.
-                    If d.SubItems(2).Text = Nosa("wait") AndAlso _
+                    If d.SubItems(2).Text = LangText("wait") AndAlso _
                         d.SubItems(3).Text = "-" Then
-                        d.SubItems(2).Text = Nosa("started2")
+                        d.SubItems(2).Text = LangText("started2")
                         ' The cell shows the begin time in the locale's short date format. The Tag
                         ' and the XML keep the sortable fixed format.
                         d.SubItems(3).Text = Format(Now, "d") & " " & Format(Now, "HH:mm:ss (ddd)")
@@ -164,7 +164,7 @@ Partial Public Class Main
                         flag = True
                     End If
                 Next
-                If flag = False Then MsgBox(Nosa("paused_c"), _
+                If flag = False Then MsgBox(LangText("paused_c"), _
                     MsgBoxStyle.Information) : Exit Sub
                 xd.Save(tasksFile)
             Case "tsmiStop", "tsmiStop2"
@@ -172,8 +172,8 @@ Partial Public Class Main
                 For Each d As ListViewItem In tlv.SelectedItems
                     ' Only started tasks can be finished. Paused and waiting tasks are left as
                     ' they are.
-                    If d.SubItems(2).Text = Nosa("started2") Then
-                        d.SubItems(2).Text = Nosa("finished2")
+                    If d.SubItems(2).Text = LangText("started2") Then
+                        d.SubItems(2).Text = LangText("finished2")
                         d.SubItems(4).Text = Format(Now, "d") & " " & Format(Now, "HH:mm:ss (ddd)")
                         d.SubItems(4).Tag = Format(Now, "yyyy-MM-dd HH:mm:ss")
                         d.ForeColor = Color.FromArgb(My.Settings.finished)
@@ -182,7 +182,7 @@ Partial Public Class Main
                         flag = True
                     End If
                 Next
-                If flag = False Then MsgBox(Nosa("started_s"), _
+                If flag = False Then MsgBox(LangText("started_s"), _
                     MsgBoxStyle.Information) : Exit Sub
                 xd.Save(tasksFile)
             Case "tsmiTCopy", "tsmiTCopy2"
@@ -203,7 +203,7 @@ Partial Public Class Main
                     ct = ct.Substring(0, ct.Length - 1) + vbNewLine
                 Next
                 Clipboard.SetText(ct)
-                MsgBox(Nosa("copied_tasks"), MsgBoxStyle.Information)
+                MsgBox(LangText("copied_tasks"), MsgBoxStyle.Information)
             Case "tsmiSCopy", "tsmiSCopy2"
                 Clipboard.Clear()
                 Dim ct As String = String.Empty
@@ -211,32 +211,32 @@ Partial Public Class Main
                 ' Row 0 of tlvS holds the sum and row 1 holds the average. Subitems 1 to 7 are
                 ' years, months, weeks, days, hours, minutes and seconds.
                 With tlvS.Items(0)
-                    ct += Nosa("sum2") & .SubItems(1).Text & " " & _
-                            Nosa("years1") + ", " & .SubItems(2).Text & " " & _
-                            Nosa("month1") + ", " & .SubItems(3).Text & " " & _
-                            Nosa("weeks2") + ", " & .SubItems(4).Text & " " & _
-                            Nosa("days2") + ", " & .SubItems(5).Text & " " & _
-                            Nosa("hours2") + ", " & .SubItems(6).Text & " " & _
-                            Nosa("mins3") + ", " & .SubItems(7).Text & " " & _
-                            Nosa("secs1") + vbNewLine
+                    ct += LangText("sum2") & .SubItems(1).Text & " " & _
+                            LangText("years1") + ", " & .SubItems(2).Text & " " & _
+                            LangText("month1") + ", " & .SubItems(3).Text & " " & _
+                            LangText("weeks2") + ", " & .SubItems(4).Text & " " & _
+                            LangText("days2") + ", " & .SubItems(5).Text & " " & _
+                            LangText("hours2") + ", " & .SubItems(6).Text & " " & _
+                            LangText("mins3") + ", " & .SubItems(7).Text & " " & _
+                            LangText("secs1") + vbNewLine
                 End With
                 ' The average line ends without a newline, so it is the last line of the copied
                 ' text.
                 With tlvS.Items(1)
-                    ct += Nosa("average2") & .SubItems(1).Text & " " & _
-                            Nosa("years1") + ", " & .SubItems(2).Text & " " & _
-                            Nosa("month1") + ", " & .SubItems(3).Text & " " & _
-                            Nosa("weeks2") + ", " & .SubItems(4).Text & " " & _
-                            Nosa("days2") + ", " & .SubItems(5).Text & " " & _
-                            Nosa("hours2") + ", " & .SubItems(6).Text & " " & _
-                            Nosa("mins3") + ", " & .SubItems(7).Text & " " & _
-                            Nosa("secs1")
+                    ct += LangText("average2") & .SubItems(1).Text & " " & _
+                            LangText("years1") + ", " & .SubItems(2).Text & " " & _
+                            LangText("month1") + ", " & .SubItems(3).Text & " " & _
+                            LangText("weeks2") + ", " & .SubItems(4).Text & " " & _
+                            LangText("days2") + ", " & .SubItems(5).Text & " " & _
+                            LangText("hours2") + ", " & .SubItems(6).Text & " " & _
+                            LangText("mins3") + ", " & .SubItems(7).Text & " " & _
+                            LangText("secs1")
                 End With
                 Clipboard.SetText(ct)
-                MsgBox(Nosa("copy_statistics"), MsgBoxStyle.Information)
+                MsgBox(LangText("copy_statistics"), MsgBoxStyle.Information)
             Case "tsmiBR"
                 Dim mrBR As MsgBoxResult = _
-                    MsgBox(Nosa("back_restore2"), _
+                    MsgBox(LangText("back_restore2"), _
                             MsgBoxStyle.YesNoCancel + MsgBoxStyle.Information)
                 If mrBR = MsgBoxResult.Cancel Then
                     Exit Sub
@@ -244,7 +244,7 @@ Partial Public Class Main
                 Dim fbdB As New FolderBrowserDialog
                 ' Yes means back up, No means restore, and Cancel has already exited.
                 If mrBR = MsgBoxResult.Yes Then
-                    fbdB.Description = Nosa("for_back")
+                    fbdB.Description = LangText("for_back")
                     fbdB.ShowNewFolderButton = True : fbdB.ShowDialog()
                     ' An empty SelectedPath is treated as no folder chosen.
                     If fbdB.SelectedPath.Length < 1 Then _
@@ -254,13 +254,13 @@ Partial Public Class Main
                     fiB.CopyTo(fbdB.SelectedPath & "\" & fiB.Name, True)
                     fiB = New FileInfo(tasksFile)
                     fiB.CopyTo(fbdB.SelectedPath & "\" & fiB.Name, True)
-                    MsgBox(Nosa("backed_up_ok"), MsgBoxStyle.Information)
+                    MsgBox(LangText("backed_up_ok"), MsgBoxStyle.Information)
                 Else
-                    fbdB.Description = Nosa("for_restore")
+                    fbdB.Description = LangText("for_restore")
                     fbdB.ShowDialog()
                     If fbdB.SelectedPath.Length < 1 Then _
                         Exit Sub
-                    If MsgBox(Nosa("override1"), _
+                    If MsgBox(LangText("override1"), _
                               MsgBoxStyle.Question + MsgBoxStyle.YesNoCancel) = MsgBoxResult.Yes Then
                         ' A restore expects the names categories.xml and tasks.xml, and copies
                         ' nothing unless both are present.
@@ -274,9 +274,9 @@ Partial Public Class Main
                             fiB = New FileInfo(fbdB.SelectedPath & "\tasks.xml")
                             fiB.CopyTo(tasksFile, True)
                             LoadCategories(tv)
-                            MsgBox(Nosa("restored_ok"), MsgBoxStyle.Information)
+                            MsgBox(LangText("restored_ok"), MsgBoxStyle.Information)
                         Else
-                            MsgBox(Nosa("no_task1"), MsgBoxStyle.Information)
+                            MsgBox(LangText("no_task1"), MsgBoxStyle.Information)
                         End If
                     End If
                 End If

@@ -33,22 +33,22 @@ Partial Public Class Main
             Case "繁體中文" : My.Settings.lang = "tc"
             ' This item's text is in the current language. Picking it leaves the language
             ' unchanged, so the reload below is skipped.
-            Case Nosa("translate") : OpenRes(My.Settings.u_translate)
+            Case LangText("translate") : OpenRes(My.Settings.u_translate)
         End Select
         My.Settings.Save()
         If oldlang <> My.Settings.lang Then
             ' The status column holds translated text. These old-language words must be read
             ' before the new file loads, or the cells below could no longer be matched.
-            Dim tmp1 As String = Nosa("started2"), tmp2 As String = Nosa("paused"),
-                tmp3 As String = Nosa("finished2"), tmp4 As String = Nosa("wait")
+            Dim tmp1 As String = LangText("started2"), tmp2 As String = LangText("paused"),
+                tmp3 As String = LangText("finished2"), tmp4 As String = LangText("wait")
 
             ' The language code names the file, so "pt_br" loads langs\pt_br.xml under startPath.
             xd.Load($"{startPath}\langs\{My.Settings.lang}.xml")
             xeL = xd("LANG_TEXT")
             ReloadInterfacesWithLang()
 
-            Dim str1 As String = Nosa("started2"), str2 As String = Nosa("paused"),
-                str3 As String = Nosa("finished2"), str4 As String = Nosa("wait")
+            Dim str1 As String = LangText("started2"), str2 As String = LangText("paused"),
+                str3 As String = LangText("finished2"), str4 As String = LangText("wait")
 
             For Each ltmp As ListViewItem In tlv.Items
                 ' A status cell that matches none of the four old words keeps its text.
@@ -120,7 +120,7 @@ Partial Public Class Main
             Case "tsmiCheckVersion"
                 ' The prompt is shown before the check and removed after it, so the check runs
                 ' while the prompt is on screen.
-                WaitPrompt(Nosa("checking_new"), Me, lProgress)
+                WaitPrompt(LangText("checking_new"), Me, lProgress)
                 CheckLatestVer(False)
                 AfterPrompt(Me, lProgress)
             Case "tsmiRecommend"
@@ -209,14 +209,14 @@ Partial Public Class Main
         End If
         ' The panel's state is read from the button's text. That text must therefore be the
         ' current language's "more1" or "less" word.
-        If bMore.Text = Nosa("more1") Then
+        If bMore.Text = LangText("more1") Then
             ' The expanded panel ends 9 pixels below bGo. For example, Top 60 and Height 23 give a
             ' height of 92.
             pFilter.Height = bGo.Top + bGo.Height + 9
-            bMore.Text = Nosa("less")
+            bMore.Text = LangText("less")
         Else
             pFilter.Height = bMore.Top + bMore.Height + 9
-            bMore.Text = Nosa("more1")
+            bMore.Text = LangText("more1")
         End If
         ' The list starts one pixel above the panel's bottom edge and fills the rest of Panel1.
         tlv.Top = pFilter.Top + pFilter.Height - 1
@@ -230,7 +230,7 @@ Partial Public Class Main
         ' A reversed range is refused before the panel is toggled, so the panel stays open for
         ' correction.
         If dtpFrom.Value > dtpTo.Value Then
-            MsgBox(Nosa("invalid_date1"), MsgBoxStyle.Information)
+            MsgBox(LangText("invalid_date1"), MsgBoxStyle.Information)
             Return
         End If
         ' bMore_Click toggles the panel. Called from Go, it collapses the expanded panel before
@@ -346,25 +346,25 @@ Partial Public Class Main
                     End If
                 End If
                 If status.Length > 0 Then
-                    ' Status is matched by translated text, so the list and Nosa must use the same
+                    ' Status is matched by translated text, so the list and LangText must use the same
                     ' language.
                     Select Case lvi.SubItems(2).Text
-                        Case Nosa("wait")
+                        Case LangText("wait")
                             If Not status.Contains("W") Then
                                 lvi.Remove()
                                 Continue For
                             End If
-                        Case Nosa("paused")
+                        Case LangText("paused")
                             If Not status.Contains("P") Then
                                 lvi.Remove()
                                 Continue For
                             End If
-                        Case Nosa("finished2")
+                        Case LangText("finished2")
                             If Not status.Contains("F") Then
                                 lvi.Remove()
                                 Continue For
                             End If
-                        Case Nosa("started2")
+                        Case LangText("started2")
                             If Not status.Contains("S") Then
                                 lvi.Remove()
                                 Continue For

@@ -13,7 +13,7 @@ Partial Public Class Main
         ' At least one status is required: with none checked, Started is checked and this run
         ' filters nothing.
         If Not cbWait.Checked AndAlso Not cbFinished.Checked AndAlso Not cbStarted.Checked AndAlso Not cbPaused.Checked Then
-            MsgBox(Nosa("task_filter"), MsgBoxStyle.Information)
+            MsgBox(LangText("task_filter"), MsgBoxStyle.Information)
             cbStarted.Checked = True
             Exit Sub
         End If

@@ -27,48 +27,48 @@ Partial Public Class Main
     Public Sub LoadLangText()
         '// Translate all menu items
         If Not Declarer.startPath Like "*Debug" Then On Error Resume Next
-        tsmiAbout.Text = SelfService.Nosa("about") & "Easy Work Time Calculator"
+        tsmiAbout.Text = SelfService.LangText("about") & "Easy Work Time Calculator"
         For Each tsi As Object In ts.Items
             If TypeOf tsi Is ToolStripButton Then
                 Dim tsb As ToolStripButton = tsi
                 If tsb.AccessibleDescription IsNot Nothing Then
-                    If tsb.AccessibleDescription.Length > 0 Then tsb.Text = SelfService.Nosa(tsb.AccessibleDescription)
+                    If tsb.AccessibleDescription.Length > 0 Then tsb.Text = SelfService.LangText(tsb.AccessibleDescription)
                 End If
                 If tsb.AccessibleName IsNot Nothing Then
-                    If tsb.AccessibleName.Length > 0 Then tsb.ToolTipText = SelfService.Nosa(tsb.AccessibleName)
+                    If tsb.AccessibleName.Length > 0 Then tsb.ToolTipText = SelfService.LangText(tsb.AccessibleName)
                 End If
             End If
             If TypeOf tsi Is ToolStripDropDownButton Then
                 Dim tsddb As ToolStripDropDownButton = tsi
                 If tsddb.AccessibleDescription IsNot Nothing Then
-                    If tsddb.AccessibleDescription.Length > 0 Then tsddb.Text = SelfService.Nosa(tsddb.AccessibleDescription)
+                    If tsddb.AccessibleDescription.Length > 0 Then tsddb.Text = SelfService.LangText(tsddb.AccessibleDescription)
                 End If
                 If tsddb.AccessibleName IsNot Nothing Then
-                    If tsddb.AccessibleName.Length > 0 Then tsddb.ToolTipText = SelfService.Nosa(tsddb.AccessibleName)
+                    If tsddb.AccessibleName.Length > 0 Then tsddb.ToolTipText = SelfService.LangText(tsddb.AccessibleName)
                 End If
                 For Each tsmi As Object In tsddb.DropDownItems
                     If TypeOf tsmi Is ToolStripMenuItem Then
                         Dim _tsmi As ToolStripMenuItem = tsmi
                         If _tsmi.AccessibleDescription IsNot Nothing Then
-                            If _tsmi.AccessibleDescription.Length > 0 Then _tsmi.Text = SelfService.Nosa(_tsmi.AccessibleDescription)
+                            If _tsmi.AccessibleDescription.Length > 0 Then _tsmi.Text = SelfService.LangText(_tsmi.AccessibleDescription)
                         End If
                         If _tsmi.AccessibleName IsNot Nothing Then
                             ' On drop-down items, AccessibleName is the key for the shortcut text
                             ' shown beside the item, not for a tooltip.
-                            If _tsmi.AccessibleName.Length > 0 Then _tsmi.ShortcutKeyDisplayString = SelfService.Nosa(_tsmi.AccessibleName)
+                            If _tsmi.AccessibleName.Length > 0 Then _tsmi.ShortcutKeyDisplayString = SelfService.LangText(_tsmi.AccessibleName)
                         End If
                     End If
                 Next
             End If
         Next
         ' cmsS is not walked by the loops, so its copy item is set here on its own.
-        tsmiSCopy2.Text = SelfService.Nosa(tsmiSCopy2.AccessibleDescription)
+        tsmiSCopy2.Text = SelfService.LangText(tsmiSCopy2.AccessibleDescription)
 
         For Each tsi As Object In cmsTV.Items
             If TypeOf tsi Is ToolStripMenuItem Then
                 Dim tsmi As ToolStripMenuItem = tsi
                 If tsmi.AccessibleDescription IsNot Nothing Then
-                    If tsmi.AccessibleDescription.Length > 0 Then tsmi.Text = SelfService.Nosa(tsmi.AccessibleDescription)
+                    If tsmi.AccessibleDescription.Length > 0 Then tsmi.Text = SelfService.LangText(tsmi.AccessibleDescription)
                 End If
             End If
         Next
@@ -77,10 +77,10 @@ Partial Public Class Main
             If TypeOf tsi Is ToolStripMenuItem Then
                 Dim tsmi As ToolStripMenuItem = tsi
                 If tsmi.AccessibleDescription IsNot Nothing Then
-                    If tsmi.AccessibleDescription.Length > 0 Then tsmi.Text = SelfService.Nosa(tsmi.AccessibleDescription)
+                    If tsmi.AccessibleDescription.Length > 0 Then tsmi.Text = SelfService.LangText(tsmi.AccessibleDescription)
                 End If
                 If tsmi.AccessibleName IsNot Nothing Then
-                    If tsmi.AccessibleName.Length > 0 Then tsmi.ShortcutKeyDisplayString = SelfService.Nosa(tsmi.AccessibleName)
+                    If tsmi.AccessibleName.Length > 0 Then tsmi.ShortcutKeyDisplayString = SelfService.LangText(tsmi.AccessibleName)
                 End If
             End If
         Next
@@ -88,7 +88,7 @@ Partial Public Class Main
             If TypeOf tsi Is ToolStripMenuItem Then
                 Dim tsmi As ToolStripMenuItem = tsi
                 If tsmi.AccessibleDescription IsNot Nothing Then
-                    If tsmi.AccessibleDescription.Length > 0 Then tsmi.Text = SelfService.Nosa(tsmi.AccessibleDescription)
+                    If tsmi.AccessibleDescription.Length > 0 Then tsmi.Text = SelfService.LangText(tsmi.AccessibleDescription)
                 End If
             End If
         Next
@@ -97,39 +97,39 @@ Partial Public Class Main
         For Each c As Control In pFilter.Controls
             ' Only direct children of the filter panel are translated.
             If c.AccessibleDescription IsNot Nothing Then
-                If c.AccessibleDescription.Length > 0 Then c.Text = SelfService.Nosa(c.AccessibleDescription)
+                If c.AccessibleDescription.Length > 0 Then c.Text = SelfService.LangText(c.AccessibleDescription)
             End If
         Next
 
         '// Translate all column headers in the TListView
         With tlv.Columns
             ' Columns are found by their Name, so the header names must stay as listed here.
-            .Item("chWork").Text = SelfService.Nosa("task")
-            .Item("chCate").Text = SelfService.Nosa("categ")
-            .Item("chStatus").Text = SelfService.Nosa("status")
-            .Item("chBegan").Text = SelfService.Nosa("start_time")
-            .Item("chFinished").Text = SelfService.Nosa("end_time")
-            .Item("chYears").Text = SelfService.Nosa("years1")
-            .Item("chMonths").Text = SelfService.Nosa("month1")
-            .Item("chWeeks").Text = SelfService.Nosa("weeks2")
-            .Item("chDays").Text = SelfService.Nosa("days2")
-            .Item("chHours").Text = SelfService.Nosa("hours2")
-            .Item("chMinutes").Text = SelfService.Nosa("mins3")
-            .Item("chSeconds").Text = SelfService.Nosa("secs1")
+            .Item("chWork").Text = SelfService.LangText("task")
+            .Item("chCate").Text = SelfService.LangText("categ")
+            .Item("chStatus").Text = SelfService.LangText("status")
+            .Item("chBegan").Text = SelfService.LangText("start_time")
+            .Item("chFinished").Text = SelfService.LangText("end_time")
+            .Item("chYears").Text = SelfService.LangText("years1")
+            .Item("chMonths").Text = SelfService.LangText("month1")
+            .Item("chWeeks").Text = SelfService.LangText("weeks2")
+            .Item("chDays").Text = SelfService.LangText("days2")
+            .Item("chHours").Text = SelfService.LangText("hours2")
+            .Item("chMinutes").Text = SelfService.LangText("mins3")
+            .Item("chSeconds").Text = SelfService.LangText("secs1")
         End With
         '// Translate all column headers in the TListView with summing
         With tlvS.Columns
-            .Item("chSYears").Text = SelfService.Nosa("years1")
-            .Item("chSMonths").Text = SelfService.Nosa("month1")
-            .Item("chSWeeks").Text = SelfService.Nosa("weeks2")
-            .Item("chSDays").Text = SelfService.Nosa("days2")
-            .Item("chSHours").Text = SelfService.Nosa("hours2")
-            .Item("chSMinutes").Text = SelfService.Nosa("mins3")
-            .Item("chSSeconds").Text = SelfService.Nosa("secs1")
+            .Item("chSYears").Text = SelfService.LangText("years1")
+            .Item("chSMonths").Text = SelfService.LangText("month1")
+            .Item("chSWeeks").Text = SelfService.LangText("weeks2")
+            .Item("chSDays").Text = SelfService.LangText("days2")
+            .Item("chSHours").Text = SelfService.LangText("hours2")
+            .Item("chSMinutes").Text = SelfService.LangText("mins3")
+            .Item("chSSeconds").Text = SelfService.LangText("secs1")
         End With
         ' The summary list must already hold two rows: the sum at 0 and the average at 1.
-        tlvS.Items.Item(0).Text = SelfService.Nosa("sum1")
-        tlvS.Items.Item(1).Text = SelfService.Nosa("average1")
+        tlvS.Items.Item(0).Text = SelfService.LangText("sum1")
+        tlvS.Items.Item(1).Text = SelfService.LangText("average1")
 
         '// Set manually the location of the filter components, versus clearer code
         lStatus.Left = lFilter.Left + lFilter.Width + 9
@@ -171,7 +171,7 @@ Partial Public Class Main
             ' "-" becomes a separator, which the checking loops below skip because it is not a
             ' ToolStripMenuItem.
             .DropDownItems.Add("-")
-            .DropDownItems.Add(SelfService.Nosa("translate"))
+            .DropDownItems.Add(SelfService.LangText("translate"))
         End With
 
         '// Set check for the selected translation language
@@ -269,7 +269,7 @@ Partial Public Class Main
                 End If
 
                 '// Process status
-                status1 = IIf(status1 = "S", SelfService.Nosa("started2"), IIf(status1 = "F", SelfService.Nosa("finished2"), IIf(status1 = "W", SelfService.Nosa("wait"), SelfService.Nosa("paused")))).ToString
+                status1 = IIf(status1 = "S", SelfService.LangText("started2"), IIf(status1 = "F", SelfService.LangText("finished2"), IIf(status1 = "W", SelfService.LangText("wait"), SelfService.LangText("paused")))).ToString
                 '// Insert new listview item
                 tlvi = tlv.Items.Add(xml1.Attributes("name").Value)
                 ' The XML element name becomes the item name. The timer uses it to find the same
@@ -312,13 +312,13 @@ Partial Public Class Main
                 tlvi.SubItems.Add("")
                 tlvi.SubItems.Add("")
                 '// Set the counters of paused and finished tasks
-                If General.InStrings(tlvi.SubItems(2).Text, {SelfService.Nosa("paused"), SelfService.Nosa("finished2")}) Then SelfService.SetCounter(tlvi)
+                If General.InStrings(tlvi.SubItems(2).Text, {SelfService.LangText("paused"), SelfService.LangText("finished2")}) Then SelfService.SetCounter(tlvi)
 
-                If tlvi.SubItems(2).Text = SelfService.Nosa("paused") Then
+                If tlvi.SubItems(2).Text = SelfService.LangText("paused") Then
                     tlvi.ForeColor = Color.FromArgb(My.Settings.paused)
-                ElseIf tlvi.SubItems(2).Text = SelfService.Nosa("finished2") Then
+                ElseIf tlvi.SubItems(2).Text = SelfService.LangText("finished2") Then
                     tlvi.ForeColor = Color.FromArgb(My.Settings.finished)
-                ElseIf tlvi.SubItems(2).Text = SelfService.Nosa("wait") Then
+                ElseIf tlvi.SubItems(2).Text = SelfService.LangText("wait") Then
                     tlvi.ForeColor = Color.FromArgb(My.Settings.wait)
                 Else : tlvi.ForeColor = Color.FromArgb(My.Settings.started)
                 End If
@@ -327,7 +327,7 @@ Partial Public Class Main
             ' Each row was placed as it was added, before its cells were filled, so the list is
             ' sorted again now that they are.
             tlv.Sort()
-        Catch ex As Exception : MsgBox(SelfService.Nosa("inter_err") & ex.Message & ControlChars.NewLine & SelfService.Nosa("check_data") & Declarer.tasksFile, MsgBoxStyle.Exclamation)
+        Catch ex As Exception : MsgBox(SelfService.LangText("inter_err") & ex.Message & ControlChars.NewLine & SelfService.LangText("check_data") & Declarer.tasksFile, MsgBoxStyle.Exclamation)
         End Try
     End Sub
 
@@ -343,7 +343,7 @@ Partial Public Class Main
         ' Conversion runs before the counter check below, so a task that becomes started on this
         ' tick is counted on the same tick.
         For Each tlvi As ListViewItem In tlv.Items
-            If tlvi.SubItems(2).Text = SelfService.Nosa("wait") Then
+            If tlvi.SubItems(2).Text = SelfService.LangText("wait") Then
                 status = tlvi.SubItems(3).Tag.ToString
                 If Not status = "-" Then
                     xmlDate3 = New Date(status.Substring(0, 4), status.Substring(5, 2), status.Substring(8, 2),
@@ -354,13 +354,13 @@ Partial Public Class Main
                         ' The element is looked up by the item name, which LoadTasks set from the
                         ' XML element name.
                         DirectCast(doc("EWTC_TASKS")(tlvi.Name), XmlElement).SetAttribute("status", "S")
-                        tlvi.SubItems(2).Text = SelfService.Nosa("started2")
+                        tlvi.SubItems(2).Text = SelfService.LangText("started2")
                         tlvi.ForeColor = Color.FromArgb(My.Settings.started)
                         doc.Save(Declarer.tasksFile)
                     End If
                 End If
             End If
-            If tlvi.SubItems(2).Text = SelfService.Nosa("started2") Then SelfService.SetCounter(tlvi)
+            If tlvi.SubItems(2).Text = SelfService.LangText("started2") Then SelfService.SetCounter(tlvi)
         Next
         ' Statistics are refreshed only after every counter in the list has been updated.
         SelfService.UpdateStatistics()

@@ -76,17 +76,17 @@ Public Class Options
             For Each l As ListViewItem In Main.tlv.Items
                 ' Rows are matched by their translated status text; any row matching none of these
                 ' gets the started color.
-                If l.SubItems(2).Text = Nosa("paused") Then
+                If l.SubItems(2).Text = LangText("paused") Then
                     l.ForeColor = Color.FromArgb(.paused)
-                ElseIf l.SubItems(2).Text = Nosa("finished2") Then
+                ElseIf l.SubItems(2).Text = LangText("finished2") Then
                     l.ForeColor = Color.FromArgb(.finished)
-                ElseIf l.SubItems(2).Text = Nosa("wait") Then
+                ElseIf l.SubItems(2).Text = LangText("wait") Then
                     l.ForeColor = Color.FromArgb(.wait)
                 Else
                     l.ForeColor = Color.FromArgb(.started)
                 End If
                 ' Only paused and finished rows are recounted here.
-                If InStrings(l.SubItems(2).Text, New String() {Nosa("paused"), Nosa("finished2")}) Then
+                If InStrings(l.SubItems(2).Text, New String() {LangText("paused"), LangText("finished2")}) Then
                     SetCounter(l)
                 End If
             Next
@@ -119,12 +119,12 @@ Public Class Options
 
     Private Sub LoadLangText()
         If Not startPath Like "*Debug" Then On Error Resume Next
-        Text = Nosa(AccessibleDescription)
+        Text = LangText(AccessibleDescription)
         For Each c As Control In Controls
             ' Controls without a key keep their designer text.
             If c.AccessibleDescription IsNot Nothing AndAlso _
                c.AccessibleDescription.Length > 0 Then _
-            c.Text = Nosa(c.AccessibleDescription)
+            c.Text = LangText(c.AccessibleDescription)
         Next
         ' Translated captions change the AutoSize widths, so the layout is rebuilt after the text
         ' is loaded. The two left labels are right-aligned to the wider of them.

@@ -5,7 +5,7 @@ Friend Module SelfService
     Sub CheckLatestVer(Optional ByVal silent As Boolean = False)
         Dim lv As String = String.Empty
         Using wc As New Net.WebClient : With wc
-            Dim cnte As String = Nosa("cannot_connect") & vbNewLine & vbNewLine & Nosa("set_proxy")
+            Dim cnte As String = LangText("cannot_connect") & vbNewLine & vbNewLine & LangText("set_proxy")
             Try
                 lv = .DownloadString(My.Settings.u_ver)
                 ' A reply of 3 to 9 characters counts as a version. Any value other than "9.0" is
@@ -15,14 +15,14 @@ Friend Module SelfService
                     If lv <> "9.0" Then
                         ' The update prompt shows even when silent; silent only hides the
                         ' no-update and failure messages.
-                        If MsgBox(Nosa("new_ver_found"), MsgBoxStyle.Question + MsgBoxStyle.OkCancel + MsgBoxStyle.MsgBoxSetForeground) = MsgBoxResult.Ok Then
+                        If MsgBox(LangText("new_ver_found"), MsgBoxStyle.Question + MsgBoxStyle.OkCancel + MsgBoxStyle.MsgBoxSetForeground) = MsgBoxResult.Ok Then
                             OpenRes(My.Settings.u_updates)
                             OpenRes(My.Settings.u_installer)
                             ' Exits after opening both pages, only when the user pressed OK.
                             Application.Exit()
                         End If
                     Else
-                        If Not silent Then MsgBox(Nosa("no_new_ver"), MsgBoxStyle.Information)
+                        If Not silent Then MsgBox(LangText("no_new_ver"), MsgBoxStyle.Information)
                     End If
                 Else
                     If Not silent Then MsgBox(cnte, MsgBoxStyle.Exclamation)
@@ -49,13 +49,13 @@ Friend Module SelfService
         Dim diffT As Long
         ' Status is matched against the translated text, so the status column must hold strings
         ' from the current language or the task counts as running and is timed up to Now.
-        If l.SubItems(2).Text = Nosa("paused") Then
+        If l.SubItems(2).Text = LangText("paused") Then
             t = l.SubItems(2).Tag.ToString
             dtE = New Date(t.Substring(0, 4), t.Substring(5, 2), t.Substring(8, 2), t.Substring(11, 2), t.Substring(14, 2), t.Substring(17, 2))
             ' l.Tag is subtracted as seconds from the span; Math.Abs keeps the span positive if
             ' the end tag is earlier than the start.
             diffT = Math.Abs(DateDiff(DateInterval.Second, dtS, dtE)) - CLng(l.Tag)
-        ElseIf l.SubItems(2).Text = Nosa("finished2") Then
+        ElseIf l.SubItems(2).Text = LangText("finished2") Then
             t = l.SubItems(4).Tag.ToString
             dtE = New Date(t.Substring(0, 4), t.Substring(5, 2), t.Substring(8, 2), t.Substring(11, 2), t.Substring(14, 2), t.Substring(17, 2))
             diffT = Math.Abs(DateDiff(DateInterval.Second, dtS, dtE)) - CLng(l.Tag)
@@ -92,18 +92,18 @@ Friend Module SelfService
             ' numeric; rows whose text is not numeric add nothing.
             If IsNumeric(l.SubItems(11).Text) Then allT += CLng(l.SubItems(11).Text)
             Select Case l.SubItems(2).Text
-                Case Nosa("started2")
+                Case LangText("started2")
                     n_start += 1
-                Case Nosa("paused")
+                Case LangText("paused")
                     n_paused += 1
-                Case Nosa("finished2")
+                Case LangText("finished2")
                     n_fi += 1
-                Case Nosa("wait")
+                Case LangText("wait")
                     n_wait += 1
             End Select
         Next
         With Main
-            .lStatistics.Text = Nosa("statistics1") & n_t & " " & Nosa("tasks") & " >> " & n_wait & " " & Nosa("wait") & " | " & n_start & " " & Nosa("started2") & " | " & n_paused & " " & Nosa("paused") & " | " & n_fi & " " & Nosa("finished2")
+            .lStatistics.Text = LangText("statistics1") & n_t & " " & LangText("tasks") & " >> " & n_wait & " " & LangText("wait") & " | " & n_start & " " & LangText("started2") & " | " & n_paused & " " & LangText("paused") & " | " & n_fi & " " & LangText("finished2")
             lsS.Items(0).SubItems(1).Text = Format(allT / 3600 / 24 / 365.25, ("#,0." & StrDup(My.Settings.years, "#"))).ToString
             lsS.Items(0).SubItems(2).Text = Format(allT / 3600 / 24 / 30.4375, ("#,0." & StrDup(My.Settings.months, "#"))).ToString
             lsS.Items(0).SubItems(3).Text = Format(allT / 3600 / 24 / 7, ("#,0." & StrDup(My.Settings.weeks, "#"))).ToString
@@ -147,15 +147,15 @@ Friend Module SelfService
         End If
     End Sub
 
-    Public Function Nosa(ByVal entry As String) As String
+    Public Function LangText(ByVal entry As String) As String
         If Not Declarer.startPath Like "*Debug" Then
             On Error Resume Next
         End If
         ' Keys are looked up in lower case; a missing key returns the key itself.
         If Declarer.xeL(entry.ToLower) IsNot Nothing Then
-            Nosa = Declarer.xeL(entry.ToLower).GetAttribute("text")
+            LangText = Declarer.xeL(entry.ToLower).GetAttribute("text")
         Else
-            Nosa = entry
+            LangText = entry
         End If
     End Function
 

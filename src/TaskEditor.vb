@@ -20,7 +20,7 @@ Public Class TaskEditor
 
         If Me.Tag.ToString = "A" Then
             'Adding
-            Me.Text = Nosa("add_task")
+            Me.Text = LangText("add_task")
             SetStartTimeEnabled(True)
 
             tbTask.Text = ""
@@ -37,7 +37,7 @@ Public Class TaskEditor
             SetStartTimeEnabled(False)
 
             Dim lvi As ListViewItem = Main.tlv.SelectedItems.Item(0)
-            Me.Text = Nosa("edit_task") & lvi.Text
+            Me.Text = LangText("edit_task") & lvi.Text
             tbTask.Text = lvi.Text
             tbTooltip.Text = lvi.ToolTipText
             ' The category key is kept in the Tag of subitem 1.
@@ -74,7 +74,7 @@ Public Class TaskEditor
             ' Controls with an empty description keep their designer text.
             If ctrl.AccessibleDescription IsNot Nothing Then
                 If ctrl.AccessibleDescription.Length > 0 Then
-                    ctrl.Text = Nosa(ctrl.AccessibleDescription)
+                    ctrl.Text = LangText(ctrl.AccessibleDescription)
                 End If
             End If
         Next
@@ -130,10 +130,10 @@ Public Class TaskEditor
         Dim bOK As Boolean = False
 
         If tbTask.Text.Trim.Length < 1 Then
-            MsgBox(Nosa("fill_task"), vbInformation)
+            MsgBox(LangText("fill_task"), vbInformation)
             tbTask.Select()
         ElseIf tbTask.Text.Contains(Chr(34)) OrElse tbTooltip.Text.Contains(Chr(34)) Then
-            MsgBox(Nosa("ewtc_quote1"), vbInformation)
+            MsgBox(LangText("ewtc_quote1"), vbInformation)
             tbTask.Select()
         Else
             ' An edit cannot change the start time, so only an add checks the plan.
@@ -142,7 +142,7 @@ Public Class TaskEditor
                 Dim plannedStart As New DateTime(dtpD.Value.Year, dtpD.Value.Month, dtpD.Value.Day, dtpT.Value.Hour, dtpT.Value.Minute, dtpT.Value.Second)
 
                 If plannedStart < Now Then
-                    MsgBox(Nosa("plan_less"), vbInformation)
+                    MsgBox(LangText("plan_less"), vbInformation)
                     dtpT.Select()
                     Return bOK
                 End If
@@ -166,7 +166,7 @@ Public Class TaskEditor
             If btn.Name = "bSA" Then
                 'No hemos clicado en bSC, sino en bSA
                 'Limpiamos el editor:
-                Me.Text = Nosa("add_task")
+                Me.Text = LangText("add_task")
                 SetStartTimeEnabled(True)
                 tbTask.Text = ""
                 tbTooltip.Text = ""
@@ -256,7 +256,7 @@ Public Class TaskEditor
                 t(0).Selected = True
             End If
         Catch ex As Exception
-            MsgBox(Nosa("inter_err") & ex.Message & vbCrLf & Nosa("check_data") & tasksFile, MsgBoxStyle.Exclamation)
+            MsgBox(LangText("inter_err") & ex.Message & vbCrLf & LangText("check_data") & tasksFile, MsgBoxStyle.Exclamation)
             Return False
         End Try
 

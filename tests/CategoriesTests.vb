@@ -39,7 +39,7 @@ Public Class CategoriesTests
         Assert.AreEqual("Key clients", main.tv.Nodes.Find("C0/C1/C0", True)(0).Text)
 
         SelectNode(main, "C0/C0")
-        CollectionAssert.AreEqual({Nosa("del_cate")}, Answering(Sub() Click(main.tsddbCategories, "tsmiDelCate"), DialogResult.Yes))
+        CollectionAssert.AreEqual({LangText("del_cate")}, Answering(Sub() Click(main.tsddbCategories, "tsmiDelCate"), DialogResult.Yes))
         Assert.IsNull(Load(catesFile).SelectSingleNode("/EWTC_CATES/C0/C0"))
         Assert.AreEqual("/C0/", Load(tasksFile)("EWTC_TASKS")("T0").GetAttribute("cate"))
         Assert.AreEqual("C0", main.tv.SelectedNode.Name)
@@ -96,9 +96,9 @@ Public Class CategoriesTests
     <Test>
     Public Sub RefusesEmptyTextAQuoteADuplicateASixthLevelAndDeletingTheRoot()
         Dim main As Main = StartFresh()
-        CollectionAssert.AreEqual({Nosa("fill_text")}, SaveCategory(main, "tsmiAddCate", " "))
-        CollectionAssert.AreEqual({Nosa("ewtc_quote")}, SaveCategory(main, "tsmiAddCate", "Say ""hi"""))
-        CollectionAssert.AreEqual({Nosa("dup_cate")}, SaveCategory(main, "tsmiAddCate", "life"))
+        CollectionAssert.AreEqual({LangText("fill_text")}, SaveCategory(main, "tsmiAddCate", " "))
+        CollectionAssert.AreEqual({LangText("ewtc_quote")}, SaveCategory(main, "tsmiAddCate", "Say ""hi"""))
+        CollectionAssert.AreEqual({LangText("dup_cate")}, SaveCategory(main, "tsmiAddCate", "life"))
         Assert.AreEqual(3, main.tv.GetNodeCount(True))
 
         Dim name As String = "C0"
@@ -107,11 +107,11 @@ Public Class CategoriesTests
             name &= If(level = 1, "/C2", "/C0")
             SelectNode(main, name)
         Next
-        CollectionAssert.AreEqual({Nosa("max_level")}, Answering(Sub() Click(main.tsddbCategories, "tsmiAddCate")))
+        CollectionAssert.AreEqual({LangText("max_level")}, Answering(Sub() Click(main.tsddbCategories, "tsmiAddCate")))
         Assert.AreEqual(7, main.tv.GetNodeCount(True))
 
         SelectNode(main, "C0")
-        CollectionAssert.AreEqual({Nosa("root_cate")}, Answering(Sub() Click(main.tsddbCategories, "tsmiDelCate")))
+        CollectionAssert.AreEqual({LangText("root_cate")}, Answering(Sub() Click(main.tsddbCategories, "tsmiDelCate")))
         Assert.IsNotNull(Load(catesFile).SelectSingleNode("/EWTC_CATES/C0"))
     End Sub
 End Class

@@ -11,7 +11,7 @@ Public Class DataTests
         Dim backup As String = Path.Combine(TempUserFolders.Root, "backup")
         Directory.CreateDirectory(backup)
         FolderToPick = backup
-        CollectionAssert.AreEqual({Nosa("back_restore2"), Nosa("backed_up_ok")}, Answering(Sub() Click(main.tsddbTools, "tsmiBR"), DialogResult.Yes))
+        CollectionAssert.AreEqual({LangText("back_restore2"), LangText("backed_up_ok")}, Answering(Sub() Click(main.tsddbTools, "tsmiBR"), DialogResult.Yes))
         FileAssert.AreEqual(catesFile, Path.Combine(backup, "categories.xml"))
         FileAssert.AreEqual(tasksFile, Path.Combine(backup, "tasks.xml"))
 
@@ -20,7 +20,7 @@ Public Class DataTests
         cates.Save(catesFile)
         File.WriteAllText(tasksFile, "<EWTC_TASKS />")
         main.tv.Nodes.Clear()
-        CollectionAssert.AreEqual({Nosa("back_restore2"), Nosa("override1"), Nosa("restored_ok")},
+        CollectionAssert.AreEqual({LangText("back_restore2"), LangText("override1"), LangText("restored_ok")},
                                   Answering(Sub() Click(main.tsddbTools, "tsmiBR"), DialogResult.No, DialogResult.Yes))
         FileAssert.AreEqual(Path.Combine(backup, "tasks.xml"), tasksFile)
         Assert.AreEqual(3, main.tv.GetNodeCount(True))
@@ -28,7 +28,7 @@ Public Class DataTests
 
         File.Delete(Path.Combine(backup, "tasks.xml"))
         File.WriteAllText(tasksFile, "<EWTC_TASKS />")
-        CollectionAssert.AreEqual({Nosa("back_restore2"), Nosa("override1"), Nosa("no_task1")},
+        CollectionAssert.AreEqual({LangText("back_restore2"), LangText("override1"), LangText("no_task1")},
                                   Answering(Sub() Click(main.tsddbTools, "tsmiBR"), DialogResult.No, DialogResult.Yes))
         Assert.AreEqual("<EWTC_TASKS />", File.ReadAllText(tasksFile))
     End Sub

@@ -48,14 +48,14 @@ Public Class FilterTests
         main.cbWait.Checked = False
         main.cbPaused.Checked = False
         main.cbFinished.Checked = False
-        CollectionAssert.AreEqual({Nosa("task_filter")}, Answering(Sub() main.cbStarted.Checked = False))
+        CollectionAssert.AreEqual({LangText("task_filter")}, Answering(Sub() main.cbStarted.Checked = False))
         Assert.IsTrue(main.cbStarted.Checked)
         Assert.AreEqual({"Alpha"}, Listed(main))
 
         main.rbCustom.Checked = True
         main.dtpFrom.Value = Today
         main.dtpTo.Value = Today.AddDays(-1)
-        CollectionAssert.AreEqual({Nosa("invalid_date1")}, Answering(Sub() main.bGo.PerformClick()))
+        CollectionAssert.AreEqual({LangText("invalid_date1")}, Answering(Sub() main.bGo.PerformClick()))
         Assert.AreEqual({"Alpha"}, Listed(main))
     End Sub
 End Class

@@ -25,7 +25,7 @@ Public Class LanguageTests
             Click(main.tsddbLang, name)
             StringAssert.EndsWith(My.Settings.lang & ".xml", xd.BaseURI)
             For Each key As XmlElement In keys("LANG_TEXT").ChildNodes.OfType(Of XmlElement)
-                Assert.AreNotEqual(key.Name, Nosa(key.Name), name)
+                Assert.AreNotEqual(key.Name, LangText(key.Name), name)
             Next
         Next
         Assert.AreEqual("tc", My.Settings.lang)

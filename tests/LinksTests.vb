@@ -35,7 +35,7 @@ Public Class LinksTests
         Click(main.tsddbHelp, "tsmiHelp")
         Click(main.tsddbLang, "简体中文")
         main.tsbDonate.PerformClick()
-        Click(main.tsddbLang, Nosa("translate"))
+        Click(main.tsddbLang, LangText("translate"))
         Assert.AreEqual("sc", My.Settings.lang)
         CollectionAssert.AreEquivalent({My.Settings.u_help_de, My.Settings.u_pp, My.Settings.u_help, My.Settings.u_pp_sc, My.Settings.u_translate}, Opened(5))
     End Sub
@@ -83,7 +83,7 @@ Public Class LinksTests
         CloseMain()
         My.Settings.u_ver = TempFile("ver.txt", "9.1")
         Start()
-        CollectionAssert.AreEqual({Nosa("new_ver_found")}, Answering(Sub() Pump(0.5), DialogResult.Cancel))
+        CollectionAssert.AreEqual({LangText("new_ver_found")}, Answering(Sub() Pump(0.5), DialogResult.Cancel))
         Assert.IsFalse(File.Exists(_log))
     End Sub
 
@@ -92,11 +92,11 @@ Public Class LinksTests
         Dim main As Main = StartFresh()
         Dim check As Action = Sub() Click(main.tsddbHelp, "tsmiCheckVersion")
         My.Settings.u_ver = TempFile("ver.txt", "9.0")
-        CollectionAssert.AreEqual({Nosa("no_new_ver")}, Answering(check))
+        CollectionAssert.AreEqual({LangText("no_new_ver")}, Answering(check))
         My.Settings.u_ver = TempFile("ver.txt", "9.1")
-        CollectionAssert.AreEqual({Nosa("new_ver_found")}, Answering(check, DialogResult.Cancel))
+        CollectionAssert.AreEqual({LangText("new_ver_found")}, Answering(check, DialogResult.Cancel))
         My.Settings.u_ver = TempFile("ver.txt", "9.0").Replace("ver.txt", "missing.txt")
-        StringAssert.StartsWith(Nosa("cannot_connect"), Answering(check).Single())
+        StringAssert.StartsWith(LangText("cannot_connect"), Answering(check).Single())
         Assert.IsTrue(main.Enabled)
         Assert.IsFalse(File.Exists(_log))
     End Sub

@@ -25,7 +25,7 @@ Public Class StatusTests
         SelectOnly(main, "T0") : Click(main.tsddbTasks, "tsmiPause")
         Assert.AreEqual("P", Task("T0").GetAttribute("status"))
         Assert.That(SecondsAgo(Task("T0").GetAttribute("last-paused")), Iz.InRange(0, 5))
-        Assert.AreEqual(Nosa("paused"), main.tlv.Items.Find("T0", False)(0).SubItems(2).Text)
+        Assert.AreEqual(LangText("paused"), main.tlv.Items.Find("T0", False)(0).SubItems(2).Text)
 
         SelectOnly(main, "T1") : Click(main.tsddbTasks, "tsmiContinue")
         Assert.AreEqual({"S", "-"}, {Task("T1").GetAttribute("status"), Task("T1").GetAttribute("last-paused")})
@@ -44,16 +44,16 @@ Public Class StatusTests
     Public Sub RefusesWithNothingSelectedNoTaskOrNoTaskInTheRightState()
         Dim main As Main = StartFresh()
         main.tlv.SelectedItems.Clear()
-        CollectionAssert.AreEqual({Nosa("sel_task")}, Answering(Sub() Click(main.tsddbTasks, "tsmiPause")))
+        CollectionAssert.AreEqual({LangText("sel_task")}, Answering(Sub() Click(main.tsddbTasks, "tsmiPause")))
 
         WriteTasks(main, TaskXml("T0", "Done", "F", -7200, ended:=-3600))
         SelectOnly(main, "T0")
-        CollectionAssert.AreEqual({Nosa("started_p")}, Answering(Sub() Click(main.tsddbTasks, "tsmiPause")))
-        CollectionAssert.AreEqual({Nosa("paused_c")}, Answering(Sub() Click(main.tsddbTasks, "tsmiContinue")))
-        CollectionAssert.AreEqual({Nosa("started_s")}, Answering(Sub() Click(main.tsddbTasks, "tsmiStop")))
+        CollectionAssert.AreEqual({LangText("started_p")}, Answering(Sub() Click(main.tsddbTasks, "tsmiPause")))
+        CollectionAssert.AreEqual({LangText("paused_c")}, Answering(Sub() Click(main.tsddbTasks, "tsmiContinue")))
+        CollectionAssert.AreEqual({LangText("started_s")}, Answering(Sub() Click(main.tsddbTasks, "tsmiStop")))
         Assert.AreEqual("F", Task("T0").GetAttribute("status"))
 
         WriteTasks(main)
-        CollectionAssert.AreEqual({Nosa("no_task")}, Answering(Sub() Click(main.tsddbTasks, "tsmiStop")))
+        CollectionAssert.AreEqual({LangText("no_task")}, Answering(Sub() Click(main.tsddbTasks, "tsmiStop")))
     End Sub
 End Class

@@ -40,7 +40,7 @@ Public Class TasksTests
         Assert.AreEqual({"Renamed", "/C0/C1/"}, {Task("T1").GetAttribute("name"), Task("T1").GetAttribute("cate")})
 
         main.tlv.Items.Find("T1", False)(0).Selected = True
-        CollectionAssert.AreEqual({Nosa("del_tasks_p")}, Answering(Sub() Click(main.tsddbTasks, "tsmiDelTask"), DialogResult.Yes))
+        CollectionAssert.AreEqual({LangText("del_tasks_p")}, Answering(Sub() Click(main.tsddbTasks, "tsmiDelTask"), DialogResult.Yes))
         Assert.IsNull(Task("T1"))
         Assert.IsEmpty(main.tlv.Items.Find("T1", False))
     End Sub
@@ -49,9 +49,9 @@ Public Class TasksTests
     Public Sub RefusesAnEmptyNameAQuoteAndAPlannedTimeInThePastButNotInALaterEdit()
         Dim main As Main = StartFresh()
         Dim editor As TaskEditor = My.Forms.TaskEditor
-        CollectionAssert.AreEqual({Nosa("fill_task")}, SaveTask(main, "tsmiAddTask", "  "))
-        CollectionAssert.AreEqual({Nosa("ewtc_quote1")}, SaveTask(main, "tsmiAddTask", "Say ""hi"""))
-        CollectionAssert.AreEqual({Nosa("plan_less")}, SaveTask(main, "tsmiAddTask", "Late", editor.rbPlan, Now.AddDays(-1)))
+        CollectionAssert.AreEqual({LangText("fill_task")}, SaveTask(main, "tsmiAddTask", "  "))
+        CollectionAssert.AreEqual({LangText("ewtc_quote1")}, SaveTask(main, "tsmiAddTask", "Say ""hi"""))
+        CollectionAssert.AreEqual({LangText("plan_less")}, SaveTask(main, "tsmiAddTask", "Late", editor.rbPlan, Now.AddDays(-1)))
         Assert.IsNull(Task("T1"))
 
         main.tlv.Items.Find("T0", False)(0).Selected = True

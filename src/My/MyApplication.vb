@@ -32,14 +32,14 @@ Partial Friend Class MyApplication
 
         If Not IO.File.Exists(catesFile) Then
             Dim doc As New XmlDocument
-            doc.LoadXml("<?xml version=""1.0"" encoding=""utf-8""?><EWTC_CATES><C0 text=""" & Security.SecurityElement.Escape(Nosa("cates")) & """ tooltip=""" & Security.SecurityElement.Escape(Nosa("cates_tip")) & """ icon=""0""><C0 text=""" & Security.SecurityElement.Escape(Nosa("comp_p")) & """ tooltip=""" & Security.SecurityElement.Escape(Nosa("comp_p_tip")) & """ icon=""1""></C0><C1 text=""" & Security.SecurityElement.Escape(Nosa("life")) & """ tooltip=""" & Security.SecurityElement.Escape(Nosa("life_t")) & """ icon=""2""></C1></C0></EWTC_CATES>")
+            doc.LoadXml("<?xml version=""1.0"" encoding=""utf-8""?><EWTC_CATES><C0 text=""" & Security.SecurityElement.Escape(LangText("cates")) & """ tooltip=""" & Security.SecurityElement.Escape(LangText("cates_tip")) & """ icon=""0""><C0 text=""" & Security.SecurityElement.Escape(LangText("comp_p")) & """ tooltip=""" & Security.SecurityElement.Escape(LangText("comp_p_tip")) & """ icon=""1""></C0><C1 text=""" & Security.SecurityElement.Escape(LangText("life")) & """ tooltip=""" & Security.SecurityElement.Escape(LangText("life_t")) & """ icon=""2""></C1></C0></EWTC_CATES>")
             doc.Save(catesFile)
         End If
         If Not IO.File.Exists(tasksFile) Then
             Dim sampleBegan As Date = Now.AddHours(-5)
             Dim doc As New XmlDocument
             ' The category path /C0/C0/ matches the first child category written above.
-            doc.LoadXml("<?xml version=""1.0"" encoding=""utf-8""?><EWTC_TASKS><T0 cate=""/C0/C0/"" name=""" & Security.SecurityElement.Escape(Nosa("sample_task")) & """ tooltip=""" & Security.SecurityElement.Escape(Nosa("sample_task_tip")) & """ status=""S"" began=""" & Format(sampleBegan, "yyyy-MM-dd HH:mm:ss") & """ ended=""-"" paused=""0"" last-paused=""-"" /></EWTC_TASKS>")
+            doc.LoadXml("<?xml version=""1.0"" encoding=""utf-8""?><EWTC_TASKS><T0 cate=""/C0/C0/"" name=""" & Security.SecurityElement.Escape(LangText("sample_task")) & """ tooltip=""" & Security.SecurityElement.Escape(LangText("sample_task_tip")) & """ status=""S"" began=""" & Format(sampleBegan, "yyyy-MM-dd HH:mm:ss") & """ ended=""-"" paused=""0"" last-paused=""-"" /></EWTC_TASKS>")
             doc.Save(tasksFile)
         End If
 
