@@ -129,16 +129,16 @@ Partial Public Class Main
                         d.SubItems(2).Text = LangText("started2")
                         ' The text is parsed at fixed offsets in "yyyy-MM-dd HH:mm:ss": year 0-3,
                         ' month 5-6, day 8-9, hour 11-12, minute 14-15 and second 17-18.
-                        Dim cName As String = d.SubItems(2).Tag.ToString()
-                        Dim did As DateTime = _
-                        New DateTime(CInt(cName.Substring(0, 4)), CInt(cName.Substring(5, 2)), _
-                                     CInt(cName.Substring(8, 2)), CInt(cName.Substring(11, 2)), _
-                                     CInt(cName.Substring(14, 2)), CInt(cName.Substring(17, 2)))
+                        Dim lastPaused As String = d.SubItems(2).Tag.ToString()
+                        Dim pausedAt As DateTime = _
+                        New DateTime(CInt(lastPaused.Substring(0, 4)), CInt(lastPaused.Substring(5, 2)), _
+                                     CInt(lastPaused.Substring(8, 2)), CInt(lastPaused.Substring(11, 2)), _
+                                     CInt(lastPaused.Substring(14, 2)), CInt(lastPaused.Substring(17, 2)))
                         ' d.Tag accumulates paused seconds. For example, a Tag of 120 with a pause
                         ' that began 90 s ago becomes 210. Math.Abs keeps the amount added
                         ' non-negative.
                         d.Tag = CLng(d.Tag) + Math.Abs(DateDiff(DateInterval.Second, _
-                                    did, Now))
+                                    pausedAt, Now))
                         ' "-" means there is no pending pause. The same marker is saved as
                         ' last-paused.
                         d.SubItems(2).Tag = "-"

@@ -39,36 +39,35 @@ Partial Public Class Main
         If oldlang <> My.Settings.lang Then
             ' The status column holds translated text. These old-language words must be read
             ' before the new file loads, or the cells below could no longer be matched.
-            Dim tmp1 As String = LangText("started2"), tmp2 As String = LangText("paused"),
-                tmp3 As String = LangText("finished2"), tmp4 As String = LangText("wait")
+            Dim oldStarted As String = LangText("started2"), oldPaused As String = LangText("paused"),
+                oldFinished As String = LangText("finished2"), oldWait As String = LangText("wait")
 
             ' The language code names the file, so "pt_br" loads langs\pt_br.xml under startPath.
             xd.Load($"{startPath}\langs\{My.Settings.lang}.xml")
             xeL = xd("LANG_TEXT")
             ReloadInterfacesWithLang()
 
-            Dim str1 As String = LangText("started2"), str2 As String = LangText("paused"),
-                str3 As String = LangText("finished2"), str4 As String = LangText("wait")
+            Dim newStarted As String = LangText("started2"), newPaused As String = LangText("paused"),
+                newFinished As String = LangText("finished2"), newWait As String = LangText("wait")
 
             For Each ltmp As ListViewItem In tlv.Items
                 ' A status cell that matches none of the four old words keeps its text.
                 Select Case ltmp.SubItems(2).Text
-                    Case tmp1 : ltmp.SubItems(2).Text = str1
-                    Case tmp2 : ltmp.SubItems(2).Text = str2
-                    Case tmp3 : ltmp.SubItems(2).Text = str3
-                    Case tmp4 : ltmp.SubItems(2).Text = str4
+                    Case oldStarted : ltmp.SubItems(2).Text = newStarted
+                    Case oldPaused : ltmp.SubItems(2).Text = newPaused
+                    Case oldFinished : ltmp.SubItems(2).Text = newFinished
+                    Case oldWait : ltmp.SubItems(2).Text = newWait
                 End Select
             Next
         End If
     End Sub
 
-    Private Sub Small_DropDownItemClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles tsddbHelp.DropDownItemClicked
+    Private Sub tsddbHelp_DropDownItemClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles tsddbHelp.DropDownItemClicked
         If Not startPath Like "*Debug" Then
             On Error Resume Next
         End If
         tsddbHelp.HideDropDown()
-        Dim sname = e.ClickedItem.Name
-        Select Case sname
+        Select Case e.ClickedItem.Name
             Case "tsmiHelp"
                 ' Only de, fr, sc and tc have their own pages. Every other language gets the
                 ' default address.
@@ -299,7 +298,7 @@ Partial Public Class Main
         AdjustAreasSize()
     End Sub
 
-    Private Sub Start_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
+    Private Sub Me_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
         If Not startPath Like "*Debug" Then
             On Error Resume Next
         End If

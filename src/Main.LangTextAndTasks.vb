@@ -339,16 +339,16 @@ Partial Public Class Main
     Private Sub t_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles t.Tick
         If Not Declarer.startPath Like "*Debug" Then On Error Resume Next
         '// Cycle all works and convert started/waiting task
-        Dim status As String, xmlDate3 As Date
+        Dim began As String, beganAt As Date
         ' Conversion runs before the counter check below, so a task that becomes started on this
         ' tick is counted on the same tick.
         For Each tlvi As ListViewItem In tlv.Items
             If tlvi.SubItems(2).Text = SelfService.LangText("wait") Then
-                status = tlvi.SubItems(3).Tag.ToString
-                If Not status = "-" Then
-                    xmlDate3 = New Date(status.Substring(0, 4), status.Substring(5, 2), status.Substring(8, 2),
-                                                                status.Substring(11, 2), status.Substring(14, 2), status.Substring(17, 2))
-                    If DateTime.Compare(xmlDate3, Now) <= 0 Then
+                began = tlvi.SubItems(3).Tag.ToString
+                If Not began = "-" Then
+                    beganAt = New Date(began.Substring(0, 4), began.Substring(5, 2), began.Substring(8, 2),
+                                                                began.Substring(11, 2), began.Substring(14, 2), began.Substring(17, 2))
+                    If DateTime.Compare(beganAt, Now) <= 0 Then
                         Dim doc As New XmlDocument
                         doc.Load(Declarer.tasksFile)
                         ' The element is looked up by the item name, which LoadTasks set from the
