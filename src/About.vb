@@ -52,10 +52,10 @@ Partial Public Class About
     Private Sub LoadLangText()
         If Not Declarer.startPath Like "*Debug" Then On Error Resume Next
 
-        Me.Text = LangText("about") & "Easy Work Time Calculator"
+        Me.Text = LangText("about") & EFN
         lMember.Text = LangText("ph_solution")
-        lVer.Text = LangText("version") & "9.0 (" & LangText("build") & "069)"
-        lCopyright.Text = LangText("copyright") & "2004-2020 ZaldaNor Software Limited. " & LangText("rights")
+        lVer.Text = LangText("version") & MAIN_VER & " (" & LangText("build") & BUILD_VER & ")"
+        lCopyright.Text = LangText("copyright") & COPYRIGHT & " ZaldaNor Software Limited. " & LangText("rights")
 
         tt.SetToolTip(pbCompLogo, LangText("comp_home"))
         tt.SetToolTip(pbProdLogo, LangText("prod_home"))

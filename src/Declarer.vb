@@ -8,8 +8,8 @@ Public Module Declarer
     Public Const BUILD_VER = "069"
     Public Const COPYRIGHT = "2004-2020"
     ''' <summary>
-    ''' Pixel gap CateEditor leaves between controls and from the dialog's edges when it lays them
-    ''' out after loading translated text.
+    ''' Pixel gap the forms leave between controls and from their edges when they lay them out
+    ''' after loading translated text.
     ''' </summary>
     Public Const BS = 9
 

@@ -19,18 +19,18 @@ Partial Public Class Main
         tsddbLang.HideDropDown()
         Dim oldlang As String = My.Settings.lang
         Select Case e.ClickedItem.Text
-            Case "English" : My.Settings.lang = "en"
-            Case "Nederlands" : My.Settings.lang = "nl"
-            Case "Deutsch" : My.Settings.lang = "de"
-            Case "Italiano" : My.Settings.lang = "it"
-            Case "Slovenščina" : My.Settings.lang = "sl"
-            Case "Polski" : My.Settings.lang = "pl"
-            Case "Türkçe" : My.Settings.lang = "tr"
-            Case "Português (Brasil)" : My.Settings.lang = "pt_br"
-            Case "Русский" : My.Settings.lang = "ru"
-            Case "Español" : My.Settings.lang = "es"
-            Case "简体中文" : My.Settings.lang = "sc"
-            Case "繁體中文" : My.Settings.lang = "tc"
+            Case EN : My.Settings.lang = "en"
+            Case NL : My.Settings.lang = "nl"
+            Case DE : My.Settings.lang = "de"
+            Case IT : My.Settings.lang = "it"
+            Case SL : My.Settings.lang = "sl"
+            Case PL : My.Settings.lang = "pl"
+            Case TR : My.Settings.lang = "tr"
+            Case PT_BR : My.Settings.lang = "pt_br"
+            Case RU : My.Settings.lang = "ru"
+            Case ES : My.Settings.lang = "es"
+            Case SC : My.Settings.lang = "sc"
+            Case TC : My.Settings.lang = "tc"
             ' This item's text is in the current language. Picking it leaves the language
             ' unchanged, so the reload below is skipped.
             Case LangText("translate") : OpenRes(My.Settings.u_translate)
@@ -211,10 +211,10 @@ Partial Public Class Main
         If bMore.Text = LangText("more1") Then
             ' The expanded panel ends 9 pixels below bGo. For example, Top 60 and Height 23 give a
             ' height of 92.
-            pFilter.Height = bGo.Top + bGo.Height + 9
+            pFilter.Height = bGo.Top + bGo.Height + BS
             bMore.Text = LangText("less")
         Else
-            pFilter.Height = bMore.Top + bMore.Height + 9
+            pFilter.Height = bMore.Top + bMore.Height + BS
             bMore.Text = LangText("more1")
         End If
         ' The list starts one pixel above the panel's bottom edge and fills the rest of Panel1.

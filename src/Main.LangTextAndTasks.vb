@@ -27,7 +27,7 @@ Partial Public Class Main
     Public Sub LoadLangText()
         '// Translate all menu items
         If Not Declarer.startPath Like "*Debug" Then On Error Resume Next
-        tsmiAbout.Text = SelfService.LangText("about") & "Easy Work Time Calculator"
+        tsmiAbout.Text = SelfService.LangText("about") & EFN
         For Each tsi As Object In ts.Items
             If TypeOf tsi Is ToolStripButton Then
                 Dim tsb As ToolStripButton = tsi
@@ -132,42 +132,42 @@ Partial Public Class Main
         tlvS.Items.Item(1).Text = SelfService.LangText("average1")
 
         '// Set manually the location of the filter components, versus clearer code
-        lStatus.Left = lFilter.Left + lFilter.Width + 9
+        lStatus.Left = lFilter.Left + lFilter.Width + BS
         ' Each filter control is placed 9 pixels after its left neighbour, so this must run after
         ' the text changes above and keep this order.
-        cbWait.Left = lStatus.Left + lStatus.Width + 9
-        cbStarted.Left = cbWait.Left + cbWait.Width + 9
-        cbPaused.Left = cbStarted.Left + cbStarted.Width + 9
-        cbFinished.Left = cbPaused.Left + cbPaused.Width + 9
-        lStart.Left = cbFinished.Left + cbFinished.Width + 9
-        rbYesAndToday.Left = lStart.Left + lStart.Width + 9
-        rbWeek.Left = rbYesAndToday.Left + rbYesAndToday.Width + 9
-        bMore.Left = rbWeek.Left + rbWeek.Width + 9
+        cbWait.Left = lStatus.Left + lStatus.Width + BS
+        cbStarted.Left = cbWait.Left + cbWait.Width + BS
+        cbPaused.Left = cbStarted.Left + cbStarted.Width + BS
+        cbFinished.Left = cbPaused.Left + cbPaused.Width + BS
+        lStart.Left = cbFinished.Left + cbFinished.Width + BS
+        rbYesAndToday.Left = lStart.Left + lStart.Width + BS
+        rbWeek.Left = rbYesAndToday.Left + rbYesAndToday.Width + BS
+        bMore.Left = rbWeek.Left + rbWeek.Width + BS
         ' The second row of filters starts again from lTask.
-        tbName.Left = lTask.Left + lTask.Width + 9
-        rbCustom.Left = tbName.Left + tbName.Width + 9
-        dtpFrom.Left = rbCustom.Left + rbCustom.Width + 9
-        lSub.Left = dtpFrom.Left + dtpFrom.Width + 9
-        dtpTo.Left = lSub.Left + lSub.Width + 9
-        bGo.Left = dtpTo.Left + dtpTo.Width + 9
+        tbName.Left = lTask.Left + lTask.Width + BS
+        rbCustom.Left = tbName.Left + tbName.Width + BS
+        dtpFrom.Left = rbCustom.Left + rbCustom.Width + BS
+        lSub.Left = dtpFrom.Left + dtpFrom.Width + BS
+        dtpTo.Left = lSub.Left + lSub.Width + BS
+        bGo.Left = dtpTo.Left + dtpTo.Width + BS
 
         With tsddbLang
             ' Cleared first, so calling this again after a language change does not add the list
             ' twice. Language names are shown in their own language; only the last entry is
             ' translated.
             .DropDownItems.Clear()
-            .DropDownItems.Add("Deutsch")
-            .DropDownItems.Add("English")
-            .DropDownItems.Add("Español")
-            .DropDownItems.Add("Italiano")
-            .DropDownItems.Add("Nederlands")
-            .DropDownItems.Add("Polski")
-            .DropDownItems.Add("Português (Brasil)")
-            .DropDownItems.Add("Slovenščina")
-            .DropDownItems.Add("Türkçe")
-            .DropDownItems.Add("Русский")
-            .DropDownItems.Add("简体中文")
-            .DropDownItems.Add("繁體中文")
+            .DropDownItems.Add(DE)
+            .DropDownItems.Add(EN)
+            .DropDownItems.Add(ES)
+            .DropDownItems.Add(IT)
+            .DropDownItems.Add(NL)
+            .DropDownItems.Add(PL)
+            .DropDownItems.Add(PT_BR)
+            .DropDownItems.Add(SL)
+            .DropDownItems.Add(TR)
+            .DropDownItems.Add(RU)
+            .DropDownItems.Add(SC)
+            .DropDownItems.Add(TC)
             ' "-" becomes a separator, which the checking loops below skip because it is not a
             ' ToolStripMenuItem.
             .DropDownItems.Add("-")
@@ -181,18 +181,18 @@ Partial Public Class Main
                 Dim _tsmi As ToolStripMenuItem = tsmi
                 ' Matches the saved code to the displayed name, so a new language needs an entry
                 ' both in the list above and here.
-                If (My.Settings.lang = "en" AndAlso _tsmi.Text = "English") OrElse
-                    (My.Settings.lang = "nl" AndAlso _tsmi.Text = "Nederlands") OrElse
-                    (My.Settings.lang = "it" AndAlso _tsmi.Text = "Italiano") OrElse
-                    (My.Settings.lang = "es" AndAlso _tsmi.Text = "Español") OrElse
-                    (My.Settings.lang = "de" AndAlso _tsmi.Text = "Deutsch") OrElse
-                    (My.Settings.lang = "tr" AndAlso _tsmi.Text = "Türkçe") OrElse
-                    (My.Settings.lang = "ru" AndAlso _tsmi.Text = "Русский") OrElse
-                    (My.Settings.lang = "pl" AndAlso _tsmi.Text = "Polski") OrElse
-                    (My.Settings.lang = "sl" AndAlso _tsmi.Text = "Slovenščina") OrElse
-                    (My.Settings.lang = "sc" AndAlso _tsmi.Text = "简体中文") OrElse
-                    (My.Settings.lang = "pt_br" AndAlso _tsmi.Text = "Português (Brasil)") OrElse
-                    (My.Settings.lang = "tc" AndAlso _tsmi.Text = "繁體中文") Then
+                If (My.Settings.lang = "en" AndAlso _tsmi.Text = EN) OrElse
+                    (My.Settings.lang = "nl" AndAlso _tsmi.Text = NL) OrElse
+                    (My.Settings.lang = "it" AndAlso _tsmi.Text = IT) OrElse
+                    (My.Settings.lang = "es" AndAlso _tsmi.Text = ES) OrElse
+                    (My.Settings.lang = "de" AndAlso _tsmi.Text = DE) OrElse
+                    (My.Settings.lang = "tr" AndAlso _tsmi.Text = TR) OrElse
+                    (My.Settings.lang = "ru" AndAlso _tsmi.Text = RU) OrElse
+                    (My.Settings.lang = "pl" AndAlso _tsmi.Text = PL) OrElse
+                    (My.Settings.lang = "sl" AndAlso _tsmi.Text = SL) OrElse
+                    (My.Settings.lang = "sc" AndAlso _tsmi.Text = SC) OrElse
+                    (My.Settings.lang = "pt_br" AndAlso _tsmi.Text = PT_BR) OrElse
+                    (My.Settings.lang = "tc" AndAlso _tsmi.Text = TC) Then
                     _tsmi.Checked = True
                     known = True
                     Exit For
@@ -204,7 +204,7 @@ Partial Public Class Main
             For Each tsmi As Object In tsddbLang.DropDownItems
                 If TypeOf tsmi Is ToolStripMenuItem Then
                     Dim _tsmi As ToolStripMenuItem = tsmi
-                    If _tsmi.Text = "English" Then
+                    If _tsmi.Text = EN Then
                         _tsmi.Checked = True
                         Exit For
                     End If

@@ -104,7 +104,7 @@ Partial Public Class Main
         tlv.Width = pFilter.Width
         pStatistics.Width = pFilter.Width
         ' The panel ends 9 px below the bottom of bMore.
-        pFilter.Height = bMore.Top + bMore.Height + 9
+        pFilter.Height = bMore.Top + bMore.Height + BS
         ' Overlaps the filter panel by 1 px so no gap shows between them.
         tlv.Top = pFilter.Top + pFilter.Height - 1 '20211217
 

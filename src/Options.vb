@@ -130,7 +130,7 @@ Public Class Options
         ' is loaded. The two left labels are right-aligned to the wider of them.
         Dim w As Integer = lFN.Width
         If lFC.Width > w Then w = lFC.Width
-        lFN.Left = 9 + (w - lFN.Width) : lFC.Left = 9 + (w - lFC.Width)
+        lFN.Left = BS + (w - lFN.Width) : lFC.Left = BS + (w - lFC.Width)
         cbFontName.Left = 18 + w : bWait.Left = cbFontName.Left : lPreview.Left = bWait.Left
         ' Each button overlaps the previous one by 1 pixel, so the flat borders merge into one
         ' line.
@@ -139,21 +139,21 @@ Public Class Options
         bFinished.Left = bPaused.Left + bPaused.Width - 1
         nudSize.Left = bFinished.Left + bFinished.Width - nudSize.Width
         lPreview.Width = bFinished.Left + bFinished.Width - lPreview.Left
-        lFS.Left = nudSize.Left - 9 - lFS.Width
-        cbFontName.Width = lFS.Left - 9 - cbFontName.Left
-        lYear.Left = lPre.Left + lPre.Width + 9 : nudY.Left = lYear.Left + lYear.Width + 9
-        lMonth.Left = nudY.Left + nudY.Width + 9 : nudM.Left = lMonth.Left + lMonth.Width + 9
-        lWeek.Left = nudM.Left + nudM.Width + 9 : nudW.Left = lWeek.Left + lWeek.Width + 9
-        lDay.Left = nudW.Left + nudW.Width + 9 : nudD.Left = lDay.Left + lDay.Width + 9
-        lHour.Left = nudD.Left + nudD.Width + 9 : nudH.Left = lHour.Left + lHour.Width + 9
-        lMin.Left = nudH.Left + nudH.Width + 9 : nudMi.Left = lMin.Left + lMin.Width + 9
-        nudRef.Left = lRef.Left + lRef.Width + 9
+        lFS.Left = nudSize.Left - BS - lFS.Width
+        cbFontName.Width = lFS.Left - BS - cbFontName.Left
+        lYear.Left = lPre.Left + lPre.Width + BS : nudY.Left = lYear.Left + lYear.Width + BS
+        lMonth.Left = nudY.Left + nudY.Width + BS : nudM.Left = lMonth.Left + lMonth.Width + BS
+        lWeek.Left = nudM.Left + nudM.Width + BS : nudW.Left = lWeek.Left + lWeek.Width + BS
+        lDay.Left = nudW.Left + nudW.Width + BS : nudD.Left = lDay.Left + lDay.Width + BS
+        lHour.Left = nudD.Left + nudD.Width + BS : nudH.Left = lHour.Left + lHour.Width + BS
+        lMin.Left = nudH.Left + nudH.Width + BS : nudMi.Left = lMin.Left + lMin.Width + BS
+        nudRef.Left = lRef.Left + lRef.Width + BS
         w = lPreview.Left + lPreview.Width
         If nudMi.Left + nudMi.Width > w Then w = nudMi.Left + nudMi.Width
-        ClientSize = New Size(w + 9, bCancel.Top + bCancel.Height + 9)
+        ClientSize = New Size(w + BS, bCancel.Top + bCancel.Height + BS)
         bCancel.Left = w - bCancel.Width
-        bSC.Left = bCancel.Left - 9 - bSC.Width
-        bRestore.Left = bSC.Left - 9 - bRestore.Width
+        bSC.Left = bCancel.Left - BS - bSC.Width
+        bRestore.Left = bSC.Left - BS - bRestore.Width
         lT1.Width = ClientSize.Width : lT2.Width = lT1.Width
     End Sub
 

@@ -8,11 +8,11 @@ Friend Module SelfService
             Dim cnte As String = LangText("cannot_connect") & vbNewLine & vbNewLine & LangText("set_proxy")
             Try
                 lv = .DownloadString(My.Settings.u_ver)
-                ' A reply of 3 to 9 characters counts as a version. Any value other than "9.0" is
+                ' A reply of 3 to 9 characters counts as a version. Any value other than MAIN_VER is
                 ' offered as an update; shorter or longer replies are reported as a connection
                 ' failure.
                 If lv.Length > 2 AndAlso lv.Length < 10 Then
-                    If lv <> "9.0" Then
+                    If lv <> MAIN_VER Then
                         ' The update prompt shows even when silent; silent only hides the
                         ' no-update and failure messages.
                         If MsgBox(LangText("new_ver_found"), MsgBoxStyle.Question + MsgBoxStyle.OkCancel + MsgBoxStyle.MsgBoxSetForeground) = MsgBoxResult.Ok Then

@@ -87,12 +87,12 @@ Public Class TaskEditor
 
         ' Labels are right-aligned to the widest one, 9 px right of the tree. With widths 31, 45
         ' and 58, l1.Left = 9 + 240 + 9 + 27 = 285.
-        l1.Left = tv.Left + tv.Width + 9 + (t1 - l1.Width)
-        l2.Left = tv.Left + tv.Width + 9 + (t1 - l2.Width)
-        l3.Left = tv.Left + tv.Width + 9 + (t1 - l3.Width)
+        l1.Left = tv.Left + tv.Width + BS + (t1 - l1.Width)
+        l2.Left = tv.Left + tv.Width + BS + (t1 - l2.Width)
+        l3.Left = tv.Left + tv.Width + BS + (t1 - l3.Width)
 
         ' All labels share one right edge, so any of them could set this column.
-        tbTask.Left = l1.Left + l1.Width + 9
+        tbTask.Left = l1.Left + l1.Width + BS
         tbTooltip.Left = tbTask.Left
         rbInstant.Left = tbTask.Left
         rbManual.Left = tbTask.Left
@@ -100,15 +100,15 @@ Public Class TaskEditor
         dtpD.Left = tbTask.Left
 
         ' Date and time pickers together span the task box width, e.g. 319 - 9 - 75 = 235.
-        dtpD.Width = tbTask.Width - 9 - dtpT.Width
-        dtpT.Left = dtpD.Left + dtpD.Width + 9
+        dtpD.Width = tbTask.Width - BS - dtpT.Width
+        dtpT.Left = dtpD.Left + dtpD.Width + BS
 
         ' The form width follows the pickers, and the buttons are right-aligned to it.
-        ClientSize = New Size(dtpT.Left + dtpT.Width + 9, ClientSize.Height)
+        ClientSize = New Size(dtpT.Left + dtpT.Width + BS, ClientSize.Height)
 
-        bCancel.Left = ClientSize.Width - 9 - bCancel.Width
-        bSC.Left = bCancel.Left - 9 - bSC.Width
-        bSA.Left = bSC.Left - 9 - bSA.Width
+        bCancel.Left = ClientSize.Width - BS - bCancel.Width
+        bSC.Left = bCancel.Left - BS - bSC.Width
+        bSA.Left = bSC.Left - BS - bSA.Width
     End Sub
 
     Private Sub Editor_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) _

@@ -23,12 +23,12 @@ Partial Friend Class MyApplication
         catesFile = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\ZALVINIA\"
         If Not DirectoryExists(catesFile) Then
             CreateDirectory(catesFile)
-            CreateDirectory(catesFile + "Easy Work Time Calculator")
-        ElseIf Not DirectoryExists(catesFile + "Easy Work Time Calculator") Then
-            CreateDirectory(catesFile + "Easy Work Time Calculator")
+            CreateDirectory(catesFile + EFN)
+        ElseIf Not DirectoryExists(catesFile + EFN) Then
+            CreateDirectory(catesFile + EFN)
         End If
-        tasksFile = catesFile + "Easy Work Time Calculator\tasks.xml"
-        catesFile += "Easy Work Time Calculator\categories.xml"
+        tasksFile = catesFile + EFN + "\tasks.xml"
+        catesFile += EFN + "\categories.xml"
 
         If Not IO.File.Exists(catesFile) Then
             Dim doc As New XmlDocument
