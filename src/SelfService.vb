@@ -62,18 +62,18 @@ Friend Module SelfService
         Else
             diffT = Math.Abs(DateDiff(DateInterval.Second, dtS, Now)) - CLng(l.Tag)
         End If
-        l.SubItems(11).Text = Format(diffT, "#,0").ToString
+        l.SubItems(11).Text = Format(diffT, "#,0")
 
         ' The settings give how many decimal places to show; "#,0." followed by that many "#"
         ' drops trailing zeros.
-        l.SubItems(10).Text = Format(diffT / 60, "#,0." & StrDup(My.Settings.minutes, "#")).ToString
-        l.SubItems(9).Text = Format(diffT / 3600, "#,0." & StrDup(My.Settings.hours, "#")).ToString
-        l.SubItems(8).Text = Format(diffT / 3600 / 24, "#,0." & StrDup(My.Settings.days, "#")).ToString
-        l.SubItems(7).Text = Format(diffT / 3600 / 24 / 7, "#,0." & StrDup(My.Settings.weeks, "#")).ToString
+        l.SubItems(10).Text = Format(diffT / 60, "#,0." & StrDup(My.Settings.minutes, "#"))
+        l.SubItems(9).Text = Format(diffT / 3600, "#,0." & StrDup(My.Settings.hours, "#"))
+        l.SubItems(8).Text = Format(diffT / 3600 / 24, "#,0." & StrDup(My.Settings.days, "#"))
+        l.SubItems(7).Text = Format(diffT / 3600 / 24 / 7, "#,0." & StrDup(My.Settings.weeks, "#"))
         ' 30.4375 is 365.25 / 12, an average month. For example, 90,000 seconds gives 1,500
         ' minutes, 25 hours, about 1.04 days and about 0.03 months.
-        l.SubItems(6).Text = Format(diffT / 3600 / 24 / 30.4375, "#,0." & StrDup(My.Settings.months, "#")).ToString
-        l.SubItems(5).Text = Format(diffT / 3600 / 24 / 365.25, "#,0." & StrDup(My.Settings.years, "#")).ToString
+        l.SubItems(6).Text = Format(diffT / 3600 / 24 / 30.4375, "#,0." & StrDup(My.Settings.months, "#"))
+        l.SubItems(5).Text = Format(diffT / 3600 / 24 / 365.25, "#,0." & StrDup(My.Settings.years, "#"))
         Main.tlv.EndUpdate()
     End Sub
 
@@ -104,13 +104,13 @@ Friend Module SelfService
         Next
         With Main
             .lStatistics.Text = LangText("statistics1") & n_t & " " & LangText("tasks") & " >> " & n_wait & " " & LangText("wait") & " | " & n_start & " " & LangText("started2") & " | " & n_paused & " " & LangText("paused") & " | " & n_fi & " " & LangText("finished2")
-            lsS.Items(0).SubItems(1).Text = Format(allT / 3600 / 24 / 365.25, ("#,0." & StrDup(My.Settings.years, "#"))).ToString
-            lsS.Items(0).SubItems(2).Text = Format(allT / 3600 / 24 / 30.4375, ("#,0." & StrDup(My.Settings.months, "#"))).ToString
-            lsS.Items(0).SubItems(3).Text = Format(allT / 3600 / 24 / 7, ("#,0." & StrDup(My.Settings.weeks, "#"))).ToString
-            lsS.Items(0).SubItems(4).Text = Format(allT / 3600 / 24, ("#,0." & StrDup(My.Settings.days, "#"))).ToString
-            lsS.Items(0).SubItems(5).Text = Format(allT / 3600, ("#,0." & StrDup(My.Settings.hours, "#"))).ToString
-            lsS.Items(0).SubItems(6).Text = Format(allT / 60, ("#,0." & StrDup(My.Settings.minutes, "#"))).ToString
-            lsS.Items(0).SubItems(7).Text = Format(allT, "#,0").ToString
+            lsS.Items(0).SubItems(1).Text = Format(allT / 3600 / 24 / 365.25, ("#,0." & StrDup(My.Settings.years, "#")))
+            lsS.Items(0).SubItems(2).Text = Format(allT / 3600 / 24 / 30.4375, ("#,0." & StrDup(My.Settings.months, "#")))
+            lsS.Items(0).SubItems(3).Text = Format(allT / 3600 / 24 / 7, ("#,0." & StrDup(My.Settings.weeks, "#")))
+            lsS.Items(0).SubItems(4).Text = Format(allT / 3600 / 24, ("#,0." & StrDup(My.Settings.days, "#")))
+            lsS.Items(0).SubItems(5).Text = Format(allT / 3600, ("#,0." & StrDup(My.Settings.hours, "#")))
+            lsS.Items(0).SubItems(6).Text = Format(allT / 60, ("#,0." & StrDup(My.Settings.minutes, "#")))
+            lsS.Items(0).SubItems(7).Text = Format(allT, "#,0")
             ' With no rows, the averages are set to "0" rather than dividing by a zero count.
             If Main.tlv.Items.Count < 1 Then
                 lsS.Items(1).SubItems(1).Text = "0"
@@ -121,16 +121,15 @@ Friend Module SelfService
                 lsS.Items(1).SubItems(6).Text = "0"
                 lsS.Items(1).SubItems(7).Text = "0"
             Else
-                lsS.Items(1).SubItems(1).Text = Format(allT / 3600 / 24 / 365.25 / n_t, ("#,0." & StrDup(My.Settings.years, "#"))).ToString
-                lsS.Items(1).SubItems(2).Text = Format(allT / 3600 / 24 / 30.4375 / n_t, ("#,0." & StrDup(My.Settings.months, "#"))).ToString
-                lsS.Items(1).SubItems(3).Text = Format(allT / 3600 / 24 / 7 / n_t, ("#,0." & StrDup(My.Settings.weeks, "#"))).ToString
-                lsS.Items(1).SubItems(4).Text = Format(allT / 3600 / 24 / n_t, ("#,0." & StrDup(My.Settings.days, "#"))).ToString
-                lsS.Items(1).SubItems(5).Text = Format(allT / 3600 / n_t, ("#,0." & StrDup(My.Settings.hours, "#"))).ToString
-                lsS.Items(1).SubItems(6).Text = Format(allT / 60 / n_t, ("#,0." & StrDup(My.Settings.minutes, "#"))).ToString
-                lsS.Items(1).SubItems(7).Text = Format(allT / n_t, "#,0").ToString
+                lsS.Items(1).SubItems(1).Text = Format(allT / 3600 / 24 / 365.25 / n_t, ("#,0." & StrDup(My.Settings.years, "#")))
+                lsS.Items(1).SubItems(2).Text = Format(allT / 3600 / 24 / 30.4375 / n_t, ("#,0." & StrDup(My.Settings.months, "#")))
+                lsS.Items(1).SubItems(3).Text = Format(allT / 3600 / 24 / 7 / n_t, ("#,0." & StrDup(My.Settings.weeks, "#")))
+                lsS.Items(1).SubItems(4).Text = Format(allT / 3600 / 24 / n_t, ("#,0." & StrDup(My.Settings.days, "#")))
+                lsS.Items(1).SubItems(5).Text = Format(allT / 3600 / n_t, ("#,0." & StrDup(My.Settings.hours, "#")))
+                lsS.Items(1).SubItems(6).Text = Format(allT / 60 / n_t, ("#,0." & StrDup(My.Settings.minutes, "#")))
+                lsS.Items(1).SubItems(7).Text = Format(allT / n_t, "#,0")
             End If
         End With
-        lsS = Nothing
     End Sub
 
     Sub UpgradeSettings()
