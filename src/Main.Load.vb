@@ -110,8 +110,8 @@ Partial Public Class Main
 
         ' Three and a bit text lines tall: a 20 px label gives 72 px.
         tlvS.Height = lTestHeight.Height * 3.6 '20211217
-        pStatistics.Height = tlvs.Top + tlvS.Height '20211217
-        tlvs.Width = pStatistics.Width
+        pStatistics.Height = tlvS.Top + tlvS.Height '20211217
+        tlvS.Width = pStatistics.Width
         ' Leaves Panel2 exactly as tall as the statistics panel.
         scRight.SplitterDistance = scRight.Height - pStatistics.Height - scRight.SplitterWidth
         tlv.Height = scRight.Panel1.Height - tlv.Top

@@ -5,7 +5,7 @@ Friend Module SelfService
     Sub CheckLatestVer(Optional ByVal silent As Boolean = False)
         Dim lv As String = String.Empty
         Using wc As New Net.WebClient : With wc
-            Dim cnte As String = LangText("cannot_connect") & vbNewLine & vbNewLine & LangText("set_proxy")
+            Dim cannotConnect As String = LangText("cannot_connect") & vbNewLine & vbNewLine & LangText("set_proxy")
             Try
                 lv = .DownloadString(My.Settings.u_ver)
                 ' A reply of 3 to 9 characters counts as a version. Any value other than MAIN_VER is
@@ -25,10 +25,10 @@ Friend Module SelfService
                         If Not silent Then MsgBox(LangText("no_new_ver"), MsgBoxStyle.Information)
                     End If
                 Else
-                    If Not silent Then MsgBox(cnte, MsgBoxStyle.Exclamation)
+                    If Not silent Then MsgBox(cannotConnect, MsgBoxStyle.Exclamation)
                 End If
             Catch ex As Exception
-                If Not silent Then MsgBox(cnte, MsgBoxStyle.Exclamation)
+                If Not silent Then MsgBox(cannotConnect, MsgBoxStyle.Exclamation)
             End Try
         End With : End Using
     End Sub
